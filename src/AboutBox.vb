@@ -81,6 +81,13 @@ Public NotInheritable Class AboutBox
 
     Private ptOffset As Point
 
+    Private Sub PanelDrag_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+
+        ' The offset from the cursor to the window's top-left corner, kept while dragging.
+        ptOffset = New Point(Me.Location.X - Control.MousePosition.X, Me.Location.Y - Control.MousePosition.Y)
+
+    End Sub
+
     Private Sub LinkLabelBoomy_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelBoomy.LinkClicked
 
         ' A failed browser launch is ignored, so the click does nothing.

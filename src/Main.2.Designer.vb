@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class Main
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     Friend WithEvents ComboStreamBox As System.Windows.Forms.ComboBox
     Friend WithEvents ButtonStop As System.Windows.Forms.Button
@@ -45,4 +61,41 @@ Partial Class Main
     Friend WithEvents AddArtistSirenMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AddTitleOnlySirenMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AddStationArtistSirenMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PresetsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripComboBoxRecentSirens As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents PresetsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddEditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StationInfoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ShowCurrentSongToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ArtistInfoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SupportSiNetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AmazonItemToolStripTextBox As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripStatusLabelHold As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents RecentSirensComboBoxMenuItem As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents AddArtistTitleSirenMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddStationArtistTitleSirenMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddStationTitleSirenMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PictureBoxAlbumArt As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxPrvStation As System.Windows.Forms.PictureBox
+    Friend WithEvents LinkLabelBuy As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabelBuyMP3 As System.Windows.Forms.LinkLabel
+    Friend WithEvents UpdateCheckTimer As System.Windows.Forms.Timer
+    Friend WithEvents TextBoxStationInfo As System.Windows.Forms.Label
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents LabelNoArt As System.Windows.Forms.Label
+    Friend WithEvents PanelDrag As System.Windows.Forms.Panel
+    Friend WithEvents PictureBoxDown As System.Windows.Forms.PictureBox
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents ListBoxTracks As System.Windows.Forms.ListBox
+    Friend WithEvents LabelReleaseDate As System.Windows.Forms.Label
+    Friend WithEvents PanelBadBadBadFixMeASAP As System.Windows.Forms.Panel
+    Friend WithEvents PictureBoxScrollDown As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxScrollUp As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBoxClose As System.Windows.Forms.PictureBox
+    Friend WithEvents PanelMainControls As System.Windows.Forms.Panel
+    Friend WithEvents LabelBitrate As System.Windows.Forms.Label
+    Friend WithEvents PanelSongData As System.Windows.Forms.Panel
+    Friend WithEvents PanelStationInfo As System.Windows.Forms.Panel
+    Friend WithEvents ToolTipForAlbumData As System.Windows.Forms.ToolTip
 End Class

@@ -1,0 +1,8 @@
+#!/usr/bin/env bash
+# Builds the program, its stand-ins and its tests, starts what the tests need (Xvfb when no
+# display is set, the stand-in site as the http proxy), then runs every test.
+set -euo pipefail
+cd "$(dirname "$0")/.."
+dotnet build tests/SiNet.Tests/SiNet.Tests.vbproj --nologo -v q
+source stubs/env.sh
+dotnet test tests/SiNet.Tests/SiNet.Tests.vbproj --no-build --nologo -v q "$@"
