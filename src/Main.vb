@@ -26,6 +26,11 @@ Public Class Main
     Public buyMP3 As String
 
     ''' <summary>
+    ''' The program's own site: the latest version number (version.txt) and the download page.
+    ''' </summary>
+    Public Const sinetWebsite As String = "http://website.example/"
+
+    ''' <summary>
     ''' The web player of the country in the settings: "ca" is Canada's, anything else the US one.
     ''' </summary>
     Public ReadOnly Property theCountryURL() As String
@@ -52,13 +57,139 @@ Public Class Main
         End If
 
         If splash IsNot Nothing Then splash.Invoke(New SplashScreen.UpdateStatusLabel(AddressOf splash.UpdateLabelTextUpdates))
+        checkForUpdates()
 
         If splash IsNot Nothing Then splash.Invoke(New SplashScreen.UpdateStatusLabel(AddressOf splash.UpdateLabelTextUserSettings))
         TrackBarVolume.Value = My.Settings.sinetVolumeLevel
         doWinBorder()
+        doViewChecks()
         doSetHeights(False)
 
         If splash IsNot Nothing Then splash.Invoke(New SplashScreen.UpdateStatusLabel(AddressOf splash.UpdateLabelTextSinetSiren))
+    End Sub
+
+    ''' <summary>
+    ''' Shows ToolStripStatusLabelUpdate when the program's site has a newer version than this one.
+    ''' </summary>
+    Private Sub checkForUpdates()
+        Try
+            Using web As New System.Net.WebClient()
+                Dim latest As New Version(web.DownloadString(sinetWebsite & "version.txt").Trim())
+                ToolStripStatusLabelUpdate.Visible = latest > My.Application.Info.Version
+            End Using
+        Catch ex As Exception
+            writeLog(2, "Update check failed: " & ex.Message, True)
+        End Try
+    End Sub
+
+    Private Sub UpdateCheckTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateCheckTimer.Tick
+        checkForUpdates()
+    End Sub
+
+    Private Sub ToolStripStatusLabelUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripStatusLabelUpdate.Click
+        openWebPage(sinetWebsite & "download/")
+    End Sub
+
+    ''' <summary>
+    ''' Opens a page in the desktop's browser; where none is set up, the log says so.
+    ''' </summary>
+    Public Sub openWebPage(ByVal url As String)
+        Try
+            Process.Start(url)
+        Catch ex As Exception
+            writeLog(2, "Could not open " & url & ": " & ex.Message, True)
+        End Try
+    End Sub
+
+    Private Sub WebsiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WebsiteToolStripMenuItem.Click
+        openWebPage(sinetWebsite)
+    End Sub
+
+    Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
+        openWebPage(theCountryURL)
+    End Sub
+
+    Private Sub AmazonItemToolStripTextBox_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles AmazonItemToolStripTextBox.KeyDown
+        If e.KeyCode = Keys.Enter Then
+            openWebPage("http://www.amazon.com/dp/" & AmazonItemToolStripTextBox.Text.Trim())
+        End If
+    End Sub
+
+    Private Sub SettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsToolStripMenuItem.Click, SettingsContextMenuItem.Click
+        If SettingsDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            doWinBorder()
+            doSetHeights(False)
+        End If
+    End Sub
+
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click, AboutContextMenuItem.Click
+        AboutBox.ShowDialog()
+    End Sub
+
+    Private Sub ShowLogToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowLogToolStripMenuItem.Click
+        AppLogForm.Visible = ShowLogToolStripMenuItem.Checked
+    End Sub
+
+    Private Sub ShowBrowserToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowBrowserToolStripMenuItem.Click
+        Browser.Visible = ShowBrowserToolStripMenuItem.Checked
+    End Sub
+
+    Private Sub ShowWindowContextMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowWindowContextMenuItem.Click
+        Me.Show()
+        Me.WindowState = FormWindowState.Normal
+        Me.Activate()
+    End Sub
+
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click, ExitContextMenuItem.Click, PictureBoxClose.Click
+        If MessageBox.Show("Are you sure you want to exit SiNet?", "- SiNet -", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
+            Me.Close()
+        End If
+    End Sub
+
+    Private Sub PictureBoxDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxDown.Click
+        Me.WindowState = FormWindowState.Minimized
+    End Sub
+
+    Private ptOffset As Point
+
+    Private Sub PanelDrag_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelDrag.MouseDown
+        ' The offset from the cursor to the window's top-left corner, kept while dragging.
+        ptOffset = New Point(Me.Location.X - Control.MousePosition.X, Me.Location.Y - Control.MousePosition.Y)
+    End Sub
+
+    Private Sub PanelDrag_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelDrag.MouseMove
+        If e.Button = Windows.Forms.MouseButtons.Left Then
+            Dim pt As Point = Control.MousePosition
+            pt.Offset(ptOffset.X, ptOffset.Y)
+            Me.Location = pt
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The View menu's check marks follow the settings that they toggle.
+    ''' </summary>
+    Private Sub doViewChecks()
+        StationInfoToolStripMenuItem.Checked = My.Settings.sinetShowStationInfo
+        ShowCurrentSongToolStripMenuItem.Checked = My.Settings.sinetShowSongName
+        ArtistInfoToolStripMenuItem.Checked = My.Settings.sinetMoreInfo
+    End Sub
+
+    Private Sub StationInfoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StationInfoToolStripMenuItem.Click
+        My.Settings.sinetShowStationInfo = Not My.Settings.sinetShowStationInfo
+        doViewChecks()
+        doSetHeights()
+    End Sub
+
+    Private Sub ShowCurrentSongToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowCurrentSongToolStripMenuItem.Click
+        My.Settings.sinetShowSongName = Not My.Settings.sinetShowSongName
+        doViewChecks()
+        doSetHeights()
+    End Sub
+
+    Private Sub ArtistInfoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArtistInfoToolStripMenuItem.Click
+        My.Settings.sinetMoreInfo = Not My.Settings.sinetMoreInfo
+        doViewChecks()
+        doSetHeights()
     End Sub
 
 End Class

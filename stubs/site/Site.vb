@@ -84,10 +84,17 @@ Module Site
         Return head.ToString
     End Function
 
+    Public Function DataText(ByVal name As String) As String
+        Return System.IO.File.ReadAllText(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", name))
+    End Function
+
     Public Function Answer(ByVal method As String, ByVal address As System.Uri, ByVal body As String) As Reply
         Select Case address.Host
             Case "www.google.com"
                 Return New Reply("<html><head><title>Search</title></head><body>Search</body></html>")
+            Case "website.example"
+                If address.AbsolutePath = "/version.txt" Then Return New Reply(DataText("version.txt"), "text/plain")
+                Return New Reply("<html><body>SiNet: the latest version to download.</body></html>")
         End Select
         Return NotFound(address)
     End Function

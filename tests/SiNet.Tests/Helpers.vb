@@ -1,0 +1,65 @@
+''' <summary>
+''' What the tests share: reading the log, answering the program's modal dialogs, raising
+''' events and pumping the message loop.
+''' </summary>
+Public Class Helpers
+
+    ''' <summary>
+    ''' The log lines written since the last call. With no desktop browser here, each page the
+    ''' program opens shows in the log as "Could not open <url>".
+    ''' </summary>
+    Public Shared Function NewLog() As String
+        Dim box As TextBox = SiNet.My.MyProject.Forms.AppLogForm.TextBoxWebInfo
+        Dim text As String = box.Text
+        box.Clear()
+        Return text
+    End Function
+
+    ''' <summary>
+    ''' Answers the next modal dialog the program shows: fill runs on it first, then it closes
+    ''' with the given result.
+    ''' </summary>
+    Public Shared Sub AnswerDialog(ByVal result As DialogResult, Optional ByVal fill As Action(Of Form) = Nothing)
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each open As Form In Application.OpenForms
+                                       If open.Modal Then
+                                           timer.Stop()
+                                           If fill IsNot Nothing Then fill(open)
+                                           If open.Visible Then open.DialogResult = result
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>Keeps the message loop going for a while, so that timers and feeds can run.</summary>
+    Public Shared Sub Pump(ByVal milliseconds As Integer, Optional ByVal done As Func(Of Boolean) = Nothing)
+        Dim until As Date = Now.AddMilliseconds(milliseconds)
+        While Now < until AndAlso (done Is Nothing OrElse Not done())
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+    ''' <summary>
+    ''' Raises an event the way the control itself does, through its protected On... method, so
+    ''' that the program's Handles clauses run: Raise(box, "OnClick") is a click on box.
+    ''' </summary>
+    Public Shared Sub Raise(ByVal target As Object, ByVal onMethod As String, Optional ByVal e As EventArgs = Nothing)
+        Dim method As Reflection.MethodInfo = target.GetType().GetMethod(onMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public)
+        method.Invoke(target, New Object() {If(e, EventArgs.Empty)})
+        Application.DoEvents()
+    End Sub
+
+    Public Shared ReadOnly Property Main As SiNet.Main
+        Get
+            Dim form As SiNet.Main = SiNet.My.MyProject.Forms.Main
+            If Not form.Visible Then form.Show()
+            Application.DoEvents()
+            Return form
+        End Get
+    End Property
+
+End Class

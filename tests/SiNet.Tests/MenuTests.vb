@@ -1,0 +1,126 @@
+''' <summary>
+''' The menus and windows: settings, about, log, browser, tray, exit, borderless window, view,
+''' web links, updates and support.
+''' </summary>
+<TestFixture>
+Public Class MenuTests
+
+    Private ReadOnly settings As SiNet.My.MySettings = SiNet.My.MySettings.Default
+
+    <Test>
+    Public Sub SettingsOkSavesAndCancelKeeps()
+        Dim main As SiNet.Main = Helpers.Main
+        settings.sinetCountry = "us"
+        Helpers.AnswerDialog(DialogResult.OK, Sub(dialog)
+                                                  Dim d As SiNet.SettingsDialog = CType(dialog, SiNet.SettingsDialog)
+                                                  d.TextBoxUser.Text = "listener"
+                                                  d.TextBoxPass.Text = "secret"
+                                                  d.ComboBoxCountry.SelectedItem = "ca"
+                                                  d.CheckBoxNoBorder.Checked = True
+                                                  d.OKButton.PerformClick()
+                                              End Sub)
+        main.SettingsToolStripMenuItem.PerformClick()
+        Assert.That(settings.sinetUser, [Is].EqualTo("listener"))
+        Assert.That(settings.sinetPass, [Is].EqualTo("secret"))
+        Assert.That(main.theCountryURL, [Is].EqualTo("http://www.siriuscanada.ca/mp/"))
+        Assert.That(main.FormBorderStyle, [Is].EqualTo(FormBorderStyle.None))
+        Assert.That(main.PictureBoxClose.Visible, [Is].True)
+
+        Helpers.AnswerDialog(DialogResult.Cancel, Sub(dialog) CType(dialog, SiNet.SettingsDialog).TextBoxUser.Text = "other")
+        main.SettingsContextMenuItem.PerformClick()
+        Assert.That(settings.sinetUser, [Is].EqualTo("listener"))
+
+        settings.sinetCountry = "us"
+        settings.sinetWinBorder = FormBorderStyle.FixedSingle
+        SiNet.Factory.doWinBorder()
+        Assert.That(main.PictureBoxClose.Visible, [Is].False)
+    End Sub
+
+    <Test>
+    Public Sub AboutShowsTheProgramsTitleAndVersion()
+        Dim shown As String = Nothing
+        Helpers.AnswerDialog(DialogResult.OK, Sub(dialog) shown = CType(dialog, SiNet.AboutBox).LabelVersion.Text & "|" & dialog.Text)
+        Helpers.Main.AboutContextMenuItem.PerformClick()
+        Assert.That(shown, [Is].EqualTo("Version 1.0.0.0|About SiNet"))
+    End Sub
+
+    <Test>
+    Public Sub ShowLogAndShowBrowserToggleTheirWindows()
+        Dim main As SiNet.Main = Helpers.Main
+        SiNet.Factory.writeLog(4, "hello log", True)
+        main.ShowLogToolStripMenuItem.PerformClick()
+        Assert.That(SiNet.My.MyProject.Forms.AppLogForm.Visible, [Is].True)
+        Assert.That(SiNet.My.MyProject.Forms.AppLogForm.TextBoxWebInfo.Text, Does.Contain("INFO: hello log"))
+        main.ShowLogToolStripMenuItem.PerformClick()
+        Assert.That(SiNet.My.MyProject.Forms.AppLogForm.Visible, [Is].False)
+        main.ShowBrowserToolStripMenuItem.PerformClick()
+        Assert.That(SiNet.My.MyProject.Forms.Browser.Visible, [Is].True)
+        main.ShowBrowserToolStripMenuItem.PerformClick()
+        Assert.That(SiNet.My.MyProject.Forms.Browser.Visible, [Is].False)
+    End Sub
+
+    <Test>
+    Public Sub ShowWindowBringsTheWindowBack()
+        Dim main As SiNet.Main = Helpers.Main
+        main.Hide()
+        main.ShowWindowContextMenuItem.PerformClick()
+        Assert.That(main.WindowState, [Is].EqualTo(FormWindowState.Normal))
+        Assert.That(main.Visible, [Is].True)
+    End Sub
+
+    <Test>
+    Public Sub ExitAsksFirstAndClosesOnYes()
+        Dim main As SiNet.Main = Helpers.Main
+        Helpers.AnswerDialog(DialogResult.No)
+        main.ExitToolStripMenuItem.PerformClick()
+        Assert.That(main.IsDisposed OrElse Not main.Visible, [Is].False)
+        Helpers.AnswerDialog(DialogResult.Yes)
+        main.ExitContextMenuItem.PerformClick()
+        Assert.That(main.Visible, [Is].False)
+    End Sub
+
+    <Test>
+    Public Sub ViewItemsToggleTheirPanelsAndResize()
+        Dim main As SiNet.Main = Helpers.Main
+        main.ComboStreamBox.Enabled = True
+        main.LoginToolStripMenuItem.Enabled = False
+        settings.sinetShowStationInfo = True
+        SiNet.Factory.doSetHeights(False)
+        Dim before As Integer = main.Height
+        main.StationInfoToolStripMenuItem.PerformClick()
+        Assert.That(settings.sinetShowStationInfo, [Is].False)
+        Assert.That(main.StationInfoToolStripMenuItem.Checked, [Is].False)
+        Assert.That(main.PanelStationInfo.Visible, [Is].False)
+        Assert.That(main.Height, [Is].EqualTo(before - main.PanelStationInfo.Height))
+        main.StationInfoToolStripMenuItem.PerformClick()
+        Assert.That(main.StationInfoToolStripMenuItem.Checked, [Is].True)
+        Assert.That(main.Height, [Is].EqualTo(before))
+        main.ComboStreamBox.Enabled = False
+        main.LoginToolStripMenuItem.Enabled = True
+    End Sub
+
+    <Test>
+    Public Sub WebLinksOpenTheirPages()
+        Dim main As SiNet.Main = Helpers.Main
+        Helpers.NewLog()
+        main.WebsiteToolStripMenuItem.PerformClick()
+        Assert.That(Helpers.NewLog(), Does.Contain("http://website.example/"))
+        Helpers.Raise(main.PictureBox1, "OnClick")
+        Assert.That(Helpers.NewLog(), Does.Contain(main.theCountryURL))
+        main.AmazonItemToolStripTextBox.Text = "B000002UAL"
+        Helpers.Raise(main.AmazonItemToolStripTextBox, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Assert.That(Helpers.NewLog(), Does.Contain("http://www.amazon.com/dp/B000002UAL"))
+    End Sub
+
+    <Test>
+    Public Sub UpdateLinkShowsForANewerVersionAndOpensTheDownloadPage()
+        Dim main As SiNet.Main = Helpers.Main
+        main.ToolStripStatusLabelUpdate.Visible = False
+        Helpers.Raise(main.UpdateCheckTimer, "OnTick")
+        Assert.That(main.ToolStripStatusLabelUpdate.Visible, [Is].True, "the stand-in site serves 1.1.0.0")
+        Helpers.NewLog()
+        Helpers.Raise(main.ToolStripStatusLabelUpdate, "OnClick")
+        Assert.That(Helpers.NewLog(), Does.Contain("http://website.example/download/"))
+    End Sub
+
+End Class
