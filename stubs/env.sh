@@ -1,7 +1,12 @@
 # Sourced by tests/run.sh and stubs/start.sh once they have built what they run: builds the
-# stand-in site, starts Xvfb when no display is set and the site on a free local port as the
-# http proxy, and stops both on exit.
+# stand-in site and the browser engine stand-in, starts Xvfb when no display is set and the
+# site on a free local port as the http proxy, and stops both on exit.
 dotnet build stubs/site/site.vbproj --nologo -v q -o stubs/site/bin/out
+# The browser engine stand-in goes beside the program and beside the tests.
+for dir in src/bin/Debug/net48 tests/SiNet.Tests/bin/Debug/net48; do
+  if [ -d "$dir" ]; then dotnet build stubs/mono-webkit/mono-webkit.vbproj --nologo -v q -o "$dir"; fi
+done
+export MONO_BROWSER_ENGINE=webkit
 pids=()
 trap 'kill "${pids[@]}" 2>/dev/null || true' EXIT
 if [ -z "${DISPLAY:-}" ]; then

@@ -92,6 +92,8 @@ Module Site
         Select Case address.Host
             Case "www.google.com"
                 Return New Reply("<html><head><title>Search</title></head><body>Search</body></html>")
+            Case "www.sirius.com", "www.siriuscanada.ca"
+                Return Radio.Answer(method, address)
             Case "website.example"
                 If address.AbsolutePath = "/version.txt" Then Return New Reply(DataText("version.txt"), "text/plain")
                 Return New Reply("<html><body>SiNet: the latest version to download.</body></html>")

@@ -21,13 +21,17 @@ Public Class Helpers
     ''' </summary>
     Public Shared Sub AnswerDialog(ByVal result As DialogResult, Optional ByVal fill As Action(Of Form) = Nothing)
         Dim timer As New Timer With {.Interval = 100}
+        Dim seen As Form = Nothing
+        ' A dialog is answered on the tick after the one that first saw it, once its Load is over.
         AddHandler timer.Tick, Sub()
                                    For Each open As Form In Application.OpenForms
-                                       If open.Modal Then
+                                       If open.Modal AndAlso open Is seen Then
                                            timer.Stop()
                                            If fill IsNot Nothing Then fill(open)
                                            If open.Visible Then open.DialogResult = result
-                                           Exit For
+                                           Exit Sub
+                                       ElseIf open.Modal Then
+                                           seen = open
                                        End If
                                    Next
                                End Sub
