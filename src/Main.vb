@@ -42,6 +42,32 @@ Public Class Main
         End Get
     End Property
 
+    ''' <summary>
+    ''' The web player's page, whose small view lists the stations and tunes them.
+    ''' </summary>
+    Public ReadOnly Property thePlayerURL() As String
+        Get
+            Return theCountryURL & "player"
+        End Get
+    End Property
+
+    Private Sub LoginToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoginToolStripMenuItem.Click
+        writeLog(3, "Loading the login page...", False)
+        If getURL(theCountryURL, "login") <> "0" Then Exit Sub
+        writeLog(5, "done.", True)
+        If CaptchaDialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+            ToolStripStatusLabel1.Text = "Idle"
+            Exit Sub
+        End If
+        writeLog(3, "Logging in...", False)
+        If doLogin() <> "0" Then Exit Sub
+        writeLog(5, "done.", True)
+        If getURL(thePlayerURL, "getstreams") <> "0" Then Exit Sub
+        ToolStripStatusLabel1.Text = "Logged in."
+        LoginToolStripMenuItem.Enabled = False
+        doSetHeights()
+    End Sub
+
     Private Sub Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The splash screen runs on its own thread, so its label is set through Invoke.
         Dim splash As SplashScreen = TryCast(My.Application.SplashScreen, SplashScreen)

@@ -1,8 +1,10 @@
 #!/usr/bin/env bash
 # Builds the program, its stand-ins and its tests, starts what the tests need (Xvfb when no
-# display is set, the stand-in site as the http proxy), then runs every test.
+# display is set, the stand-in site as the http proxy), then runs every test. An argument runs
+# only the tests whose full names match it.
 set -euo pipefail
 cd "$(dirname "$0")/.."
 dotnet build tests/SiNet.Tests/SiNet.Tests.vbproj --nologo -v q
 source stubs/env.sh
-dotnet test tests/SiNet.Tests/SiNet.Tests.vbproj --no-build --nologo -v q "$@"
+cd tests/SiNet.Tests/bin/Debug/net48
+mono SiNet.Tests.exe "$@"

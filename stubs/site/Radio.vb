@@ -1,15 +1,99 @@
-' The radio service's web player, for www.sirius.com (us) and www.siriuscanada.ca (ca).
+' The radio service's web player, for www.sirius.com (us) and www.siriuscanada.ca (ca): the
+' login page with its captcha, sign-in, the player and its small view listing the stations.
+' Mono's WebBrowser sends no form data, so sign-in is a plain stand-in: whoever asks is in.
 
 Module Radio
 
+    Private ReadOnly captchas As New Dictionary(Of String, String)
+    Private ReadOnly random As New Random()
+
+    Public Class Station
+        Public Category, Genre, Stream, Name As String
+        Public Channel As Integer
+    End Class
+
+    Public Function Stations() As List(Of Station)
+        Dim list As New List(Of Station)
+        For Each line As String In Site.DataText("stations.txt").Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+            If line.StartsWith("#") Then Continue For
+            Dim f() As String = line.Trim().Split("|"c)
+            list.Add(New Station With {.Category = f(0), .Genre = f(1), .Stream = f(2), .Name = f(3), .Channel = Integer.Parse(f(4))})
+        Next
+        Return list
+    End Function
+
+    Private Function Page(ByVal body As String) As Site.Reply
+        Return New Site.Reply("<html><head><title>Satellite Radio Player</title></head><body>" & body & "</body></html>")
+    End Function
+
     Public Function Answer(ByVal method As String, ByVal address As System.Uri) As Site.Reply
         Dim path As String = address.AbsolutePath
-        If path = "/mp/test/page" Then
-            Return New Site.Reply("<html><head><title>Test page</title></head><body><p>A page of the web player.</p></body></html>")
-        ElseIf path = "/mp/test/error" Then
-            Return New Site.Reply("<html><body><p>Sorry an error has occurred. Please try again later.</p></body></html>")
+        Dim query As String = address.Query
+        Dim origin As String = "http://" & address.Host
+        If path = "/mp/" Then
+            ' A new captcha each time: 4 characters for the US site, 6 for Canada's.
+            Dim id As String = random.Next(100000, 999999).ToString()
+            Dim code As String = ""
+            For i As Integer = 1 To If(address.Host = "www.siriuscanada.ca", 6, 4)
+                code &= "ABCDEFGHJKLMNPRSTUVWXYZ23456789"(random.Next(31))
+            Next
+            SyncLock captchas
+                captchas(id) = code
+            End SyncLock
+            Return Page("<form method=""post"" action=""" & origin & "/mp/Login/subscriber""><input type=""hidden"" name=""token"" value=""T" & id & """>" & _
+                "<input type=""hidden"" name=""captchaID"" value=""" & id & """><img src=""" & origin & "/mp/captcha/image/" & id & ".jpg"">" & _
+                "<input name=""username""><input type=""password"" name=""password""><input name=""captcha_response""></form>")
+        ElseIf path.StartsWith("/mp/captcha/image/") OrElse path.StartsWith("/mp/captcha/voice/") Then
+            Dim code As String = Nothing
+            SyncLock captchas
+                captchas.TryGetValue(System.IO.Path.GetFileNameWithoutExtension(path), code)
+            End SyncLock
+            If code Is Nothing Then Return Site.NotFound(address)
+            If path.EndsWith(".wav") Then Return New Site.Reply(Tones(code), "audio/wav")
+            Return Picture(code, 131, 39, System.Drawing.Imaging.ImageFormat.Jpeg)
+        ElseIf path.StartsWith("/mp/Login/") Then
+            Return Page("<p>Welcome to the player.</p><a href=""" & origin & "/mp/player"">Listen now</a>")
+        ElseIf path = "/mp/player" AndAlso query.Contains("activity=minimize") Then
+            Dim options As String = "<option value=""none"" input=""none"">Select a stream...</option>"
+            For Each s As Station In Stations()
+                options &= "<option value=""" & System.Net.WebUtility.HtmlEncode(s.Category & "|" & s.Genre & "|" & s.Stream) & """>" & System.Net.WebUtility.HtmlEncode(s.Name) & "</option>"
+            Next
+            Return Page("<script>var playerType = ""small"";</script><select name=""stream"">" & options & "</select>")
+        ElseIf path = "/mp/player" Then
+            Return Page("<script>var playerType = ""large"";</script><p>The player.</p>")
+        ElseIf path.EndsWith(".gif") Then
+            Return Picture(System.IO.Path.GetFileNameWithoutExtension(path), 100, 45, System.Drawing.Imaging.ImageFormat.Gif)
+        ElseIf path = "/mp/test/page" Then
+            Return Page("<p>A page of the web player.</p>")
         End If
-        Return Site.NotFound(address)
+        Return Page("<p>Sorry an error has occurred. Please try again later.</p>")
+    End Function
+
+    ''' <summary>An image with the given text drawn on it: captchas and logos.</summary>
+    Public Function Picture(ByVal text As String, ByVal width As Integer, ByVal height As Integer, ByVal format As System.Drawing.Imaging.ImageFormat) As Site.Reply
+        Using image As New System.Drawing.Bitmap(width, height), g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(image), stream As New System.IO.MemoryStream()
+            g.Clear(System.Drawing.Color.White)
+            g.DrawString(text, New System.Drawing.Font(System.Drawing.FontFamily.GenericSansSerif, 12), System.Drawing.Brushes.Black, 4, 4)
+            image.Save(stream, format)
+            Return New Site.Reply(stream.ToArray(), If(format Is System.Drawing.Imaging.ImageFormat.Gif, "image/gif", "image/jpeg"))
+        End Using
+    End Function
+
+    ''' <summary>The audio captcha: a WAV with one tone a character, pitched by the character.</summary>
+    Private Function Tones(ByVal code As String) As Byte()
+        Const rate As Integer = 8000
+        Dim samples As New List(Of Byte)
+        For Each c As Char In code
+            For i As Integer = 0 To rate \ 2 - 1
+                samples.Add(CByte(128 + If(i < rate \ 3, 60 * Math.Sin(2 * Math.PI * (300 + 10 * AscW(c)) * i / rate), 0)))
+            Next
+        Next
+        Using stream As New System.IO.MemoryStream(), w As New System.IO.BinaryWriter(stream)
+            w.Write(System.Text.Encoding.ASCII.GetBytes("RIFF")) : w.Write(36 + samples.Count) : w.Write(System.Text.Encoding.ASCII.GetBytes("WAVEfmt "))
+            w.Write(16) : w.Write(CShort(1)) : w.Write(CShort(1)) : w.Write(rate) : w.Write(rate) : w.Write(CShort(1)) : w.Write(CShort(8))
+            w.Write(System.Text.Encoding.ASCII.GetBytes("data")) : w.Write(samples.Count) : w.Write(samples.ToArray())
+            Return stream.ToArray()
+        End Using
     End Function
 
 End Module

@@ -57,6 +57,26 @@ Public Class Helpers
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' Signs in through the login item as a user would, typing a code of the captcha's length.
+    ''' </summary>
+    Public Shared Sub SignIn()
+        If Not Main.LoginToolStripMenuItem.Enabled Then Exit Sub
+        AnswerDialog(DialogResult.OK, Sub(dialog)
+                                          Dim captcha As SiNet.CaptchaDialog = CType(dialog, SiNet.CaptchaDialog)
+                                          captcha.TextBoxCaptchaCode.Text = "ABCDEF".Substring(0, captcha.TextBoxCaptchaCode.MaxLength)
+                                          captcha.ButtonVerify.PerformClick()
+                                      End Sub)
+        Main.LoginToolStripMenuItem.PerformClick()
+    End Sub
+
+    ''' <summary>A new main window, signed out, with the settings' defaults for the country and order.</summary>
+    Public Shared Sub NewMain()
+        SiNet.My.MyProject.Forms.Main = Nothing
+        SiNet.My.MySettings.Default.sinetCountry = "us"
+        SiNet.My.MySettings.Default.sinetSortByName = True
+    End Sub
+
     Public Shared ReadOnly Property Main As SiNet.Main
         Get
             Dim form As SiNet.Main = SiNet.My.MyProject.Forms.Main

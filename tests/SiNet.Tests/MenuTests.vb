@@ -41,7 +41,8 @@ Public Class MenuTests
         Dim shown As String = Nothing
         Helpers.AnswerDialog(DialogResult.OK, Sub(dialog) shown = CType(dialog, SiNet.AboutBox).LabelVersion.Text & "|" & dialog.Text)
         Helpers.Main.AboutContextMenuItem.PerformClick()
-        Assert.That(shown, [Is].EqualTo("Version 1.0.0.0|About SiNet"))
+        Dim info As Microsoft.VisualBasic.ApplicationServices.AssemblyInfo = SiNet.My.MyProject.Application.Info
+        Assert.That(shown, [Is].EqualTo("Version " & info.Version.ToString & "|About " & info.Title))
     End Sub
 
     <Test>
