@@ -90,6 +90,8 @@ Public Class Main
         doWinBorder()
         doViewChecks()
         doSetHeights(False)
+        ' The "Select a stream..." overlay that getStreams shows lies over the station list.
+        LabelComboOverLay.BringToFront()
 
         If splash IsNot Nothing Then splash.Invoke(New SplashScreen.UpdateStatusLabel(AddressOf splash.UpdateLabelTextSinetSiren))
     End Sub

@@ -50,7 +50,8 @@ Module Radio
             End SyncLock
             If code Is Nothing Then Return Site.NotFound(address)
             If path.EndsWith(".wav") Then Return New Site.Reply(Tones(code), "audio/wav")
-            Return Picture(code, 131, 39, System.Drawing.Imaging.ImageFormat.Jpeg)
+            ' Sent as a GIF: Mono's PictureBox loads a JPEG from the web but does not draw it.
+            Return Picture(code, 131, 39)
         ElseIf path.StartsWith("/mp/Login/") Then
             Return Page("<p>Welcome to the player.</p><a href=""" & origin & "/mp/player"">Listen now</a>")
         ElseIf path = "/mp/player" AndAlso query.Contains("activity=minimize") Then
@@ -62,20 +63,20 @@ Module Radio
         ElseIf path = "/mp/player" Then
             Return Page("<script>var playerType = ""large"";</script><p>The player.</p>")
         ElseIf path.EndsWith(".gif") Then
-            Return Picture(System.IO.Path.GetFileNameWithoutExtension(path), 100, 45, System.Drawing.Imaging.ImageFormat.Gif)
+            Return Picture(System.IO.Path.GetFileNameWithoutExtension(path), 100, 45)
         ElseIf path = "/mp/test/page" Then
             Return Page("<p>A page of the web player.</p>")
         End If
         Return Page("<p>Sorry an error has occurred. Please try again later.</p>")
     End Function
 
-    ''' <summary>An image with the given text drawn on it: captchas and logos.</summary>
-    Public Function Picture(ByVal text As String, ByVal width As Integer, ByVal height As Integer, ByVal format As System.Drawing.Imaging.ImageFormat) As Site.Reply
+    ''' <summary>A GIF image with the given text drawn on it: captchas and logos.</summary>
+    Public Function Picture(ByVal text As String, ByVal width As Integer, ByVal height As Integer) As Site.Reply
         Using image As New System.Drawing.Bitmap(width, height), g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(image), stream As New System.IO.MemoryStream()
             g.Clear(System.Drawing.Color.White)
             g.DrawString(text, New System.Drawing.Font(System.Drawing.FontFamily.GenericSansSerif, 12), System.Drawing.Brushes.Black, 4, 4)
-            image.Save(stream, format)
-            Return New Site.Reply(stream.ToArray(), If(format Is System.Drawing.Imaging.ImageFormat.Gif, "image/gif", "image/jpeg"))
+            image.Save(stream, System.Drawing.Imaging.ImageFormat.Gif)
+            Return New Site.Reply(stream.ToArray(), "image/gif")
         End Using
     End Function
 
