@@ -336,16 +336,22 @@ Module Factory
 			Else
 				writeLog(5, "Running in Mono, no ActiveX support!", True)
 				' Under Mono an external mplayer is started only once per session, tracked by
-				' mplayerOpen.
+				' mplayerOpen. The player stand-in keeps the URL and play state for the buttons.
+				' It stays open (-idle) and takes each stream, and Stop and Mute, on its standard input.
 				If Main.mplayerOpen = False Then
-					Dim myMPlayerParms As String = "-slave -really-quiet -nojoystick -nolirc -user-agent NSPlayer -nomouseinput -ao esd,alsa,oss -prefer-ipv4 -cache 32"
+					Dim myMPlayerParms As String = "-slave -idle -really-quiet -nojoystick -nolirc -user-agent NSPlayer -nomouseinput -ao esd,alsa,oss -prefer-ipv4 -cache 32"
 					Dim mystartmp As Process = New Process
 					mystartmp.StartInfo.FileName = "/usr/bin/mplayer"
 					mystartmp.StartInfo.Arguments = myMPlayerParms
-					mystartmp.StartInfo.UseShellExecute = True
+					mystartmp.StartInfo.UseShellExecute = False
+					mystartmp.StartInfo.RedirectStandardInput = True
 					mystartmp.Start()
+					Main.mplayer = mystartmp
 					Main.mplayerOpen = True
 				End If
+				Main.AxWindowsMediaPlayer1.URL = streamASX
+				Main.AxWindowsMediaPlayer1.Ctlcontrols.play()
+				Main.mplayerCommand("loadlist """ & streamASX & """")
 			End If
 			' This refreshes the Stop/Mute buttons to the new play state.
 			iconifyPlayer()
@@ -1071,15 +1077,10 @@ ROLLEM:			While Not Main.Height = Main.maxHeight
 
 	End Sub
 
-	Public Sub doPopulateStation(Optional ByVal station As String = Nothing)
-		'*** some older code ***
-
-		If Not Main.PanelStationInfo.Visible Then Exit Sub
-
-		If station = Nothing Then station = Main.ComboStreamBox.SelectedItem
-
-		If station.Length <= 1 Then Exit Sub
-
+	''' <summary>
+	''' The station's name in an item of the station list.
+	''' </summary>
+	Public Function getStationName(ByVal station As String) As String
 		If My.Settings.sinetSortByName Then
 			If station.Contains("(") Then
 				' In name-first mode the " (number)" suffix is cut off, including the space before
@@ -1092,6 +1093,19 @@ ROLLEM:			While Not Main.Height = Main.maxHeight
 				station = station.Remove(0, 6)
 			End If
 		End If
+		Return station
+	End Function
+
+	Public Sub doPopulateStation(Optional ByVal station As String = Nothing)
+		'*** some older code ***
+
+		If Not Main.PanelStationInfo.Visible Then Exit Sub
+
+		If station = Nothing Then station = Main.ComboStreamBox.SelectedItem
+
+		If station.Length <= 1 Then Exit Sub
+
+		station = getStationName(station)
 
 		Dim aStationInfo As Array = Split(getStationInfo(getKey(station)), "|")
 

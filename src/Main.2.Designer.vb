@@ -8,6 +8,8 @@ Partial Class Main
         Try
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
+                ' The designer makes this box but puts it on no strip, which would dispose it.
+                RecentSirensComboBoxMenuItem.Dispose()
             End If
         Finally
             MyBase.Dispose(disposing)

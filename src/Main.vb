@@ -90,6 +90,7 @@ Public Class Main
         doWinBorder()
         doViewChecks()
         doSetHeights(False)
+        doPresetMenus()
         ' The "Select a stream..." overlay that getStreams shows lies over the station list.
         LabelComboOverLay.BringToFront()
 
@@ -218,6 +219,123 @@ Public Class Main
         My.Settings.sinetMoreInfo = Not My.Settings.sinetMoreInfo
         doViewChecks()
         doSetHeights()
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono the stream plays in mplayer, which initializePlayer starts once a session.
+    ''' </summary>
+    Public mplayer As Process
+
+    ''' <summary>
+    ''' Hands a command (loadlist, stop, mute, volume) to mplayer, when it runs.
+    ''' </summary>
+    Public Sub mplayerCommand(ByVal command As String)
+        If mplayer Is Nothing OrElse mplayer.HasExited Then Exit Sub
+        mplayer.StandardInput.WriteLine(command)
+        mplayer.StandardInput.Flush()
+    End Sub
+
+    ''' <summary>
+    ''' The station list's items playing now and before, for the back-to-previous-station icon.
+    ''' </summary>
+    Private currentStation As String
+    Private previousStation As String
+
+    Private Sub ComboStreamBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboStreamBox.SelectedIndexChanged
+        If ComboStreamBox.SelectedItem Is Nothing OrElse ComboStreamBox.SelectedItem = currentStation Then Exit Sub
+        LabelComboOverLay.Visible = False
+        Dim station As String = getStationName(ComboStreamBox.SelectedItem)
+        writeLog(3, "Tuning " & station & "...", False)
+        If getURL(getLandingPage(thePlayerURL, station)) <> "0" Then Exit Sub
+        If getStreamDetails(thePlayerURL, station) <> 0 Then Exit Sub
+        writeLog(5, "done.", True)
+        doPopulateStation()
+        If currentStation IsNot Nothing Then
+            previousStation = currentStation
+            PictureBoxPrvStation.Visible = True
+        End If
+        currentStation = ComboStreamBox.SelectedItem
+        StopControlsContextMenuItem.Text = ButtonStop.Text
+    End Sub
+
+    Private Sub Main_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        mplayerCommand("quit")
+    End Sub
+
+    Private Sub PictureBoxPrvStation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxPrvStation.Click
+        ComboStreamBox.SelectedItem = previousStation
+    End Sub
+
+    Private Sub LabelComboOverLay_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LabelComboOverLay.Click
+        ComboStreamBox.DroppedDown = True
+    End Sub
+
+    Private Sub ButtonStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonStop.Click, StopControlsContextMenuItem.Click
+        If AxWindowsMediaPlayer1.playState = WMPLib.WMPPlayState.wmppsPlaying Then
+            AxWindowsMediaPlayer1.Ctlcontrols.stop()
+            mplayerCommand("stop")
+        Else
+            AxWindowsMediaPlayer1.Ctlcontrols.play()
+            mplayerCommand("loadlist """ & AxWindowsMediaPlayer1.URL & """")
+        End If
+        iconifyPlayer()
+        StopControlsContextMenuItem.Text = ButtonStop.Text
+    End Sub
+
+    Private Sub ButtonMute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMute.Click, MuteControlsContextMenuItem.Click
+        AxWindowsMediaPlayer1.settings.mute = Not AxWindowsMediaPlayer1.settings.mute
+        mplayerCommand("mute " & If(AxWindowsMediaPlayer1.settings.mute, 1, 0))
+        iconifyPlayer()
+        MuteControlsContextMenuItem.Text = ButtonMute.Text
+    End Sub
+
+    Private Sub TrackBarVolume_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBarVolume.Scroll
+        AxWindowsMediaPlayer1.settings.volume = TrackBarVolume.Value
+        mplayerCommand("volume " & TrackBarVolume.Value & " 1")
+        My.Settings.sinetVolumeLevel = TrackBarVolume.Value
+    End Sub
+
+    Private Sub StationGuideToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StationGuideToolStripMenuItem.Click, StationGuideContextItem.Click
+        Guide.Show()
+        Guide.Activate()
+    End Sub
+
+    Private Sub AddEditToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddEditToolStripMenuItem.Click
+        Dim presets As New List(Of String)
+        If My.Settings.sinetPresets IsNot Nothing Then presets.AddRange(My.Settings.sinetPresets.Cast(Of String)())
+        If currentStation IsNot Nothing AndAlso Not presets.Contains(getStationName(currentStation)) Then presets.Add(getStationName(currentStation))
+        Dim answer As String = InputBox("Your preset stations, separated by commas:", "- SiNet Presets -", String.Join(", ", presets.ToArray()))
+        If answer = "" Then Exit Sub
+        My.Settings.sinetPresets = New System.Collections.Specialized.StringCollection()
+        For Each preset As String In answer.Split(","c)
+            If preset.Trim() <> "" Then My.Settings.sinetPresets.Add(preset.Trim())
+        Next
+        doPresetMenus()
+    End Sub
+
+    ''' <summary>
+    ''' Both Presets menus, the main one after Add/Edit... and the tray's, list the presets.
+    ''' </summary>
+    Private Sub doPresetMenus()
+        While PresetsMenuItem.DropDownItems.Count > 1
+            PresetsMenuItem.DropDownItems.RemoveAt(1)
+        End While
+        PresetsToolStripMenuItem.DropDownItems.Clear()
+        If My.Settings.sinetPresets Is Nothing Then Exit Sub
+        For Each preset As String In My.Settings.sinetPresets
+            PresetsMenuItem.DropDownItems.Add(preset, Nothing, AddressOf PresetItem_Click)
+            PresetsToolStripMenuItem.DropDownItems.Add(preset, Nothing, AddressOf PresetItem_Click)
+        Next
+    End Sub
+
+    Private Sub PresetItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        For Each item As String In ComboStreamBox.Items
+            If getStationName(item) = CType(sender, ToolStripItem).Text Then
+                ComboStreamBox.SelectedItem = item
+                Exit Sub
+            End If
+        Next
+        MessageBox.Show("Log in to listen to " & CType(sender, ToolStripItem).Text & ".", "- SiNet Info -", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
 End Class

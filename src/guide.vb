@@ -16,6 +16,8 @@ Public Class Guide
             dsTemp = oXmlData.DataSet
 
             DataGridView1.DataSource = dsTemp
+            ' Mono binds the grid to the "channel" table only when DataMember is set after DataSource.
+            DataGridView1.DataMember = "channel"
 
             ' Column 3 is more_info, which is bound to service_id, so the guide opens sorted by
             ' service_id.
@@ -50,7 +52,7 @@ Public Class Guide
         ElseIf e.ColumnIndex = DataGridView1.Columns("listen").Index Then
 
             Dim real_name As String = DataGridView1.Rows(e.RowIndex).Cells("station_name").Value.ToString
-            Dim loc As Integer = 0                  'location in combo box
+            Dim loc As Integer = -1                 'location in combo box
             Dim items As String = Nothing           'the items currently in combo box
             Dim c As Integer = 0
 
@@ -65,7 +67,7 @@ Public Class Guide
                     c += 1
                 Next
 
-                If loc Then
+                If loc >= 0 Then
                     Main.ComboStreamBox.SelectedIndex = loc
                 Else
                     MessageBox.Show("Sorry, I couldn't find " & real_name & " in the stream selection box. " & c, "- SiNet Info -", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -92,7 +94,8 @@ Public Class Guide
             End If
 
             ' Any other string is fetched as a web address each time this cell is formatted.
-            e.Value = Drawing.Image.FromStream(System.Net.WebRequest.Create(data).GetResponse().GetResponseStream())        ' get the pic formatted.
+            ' The download ends each response, so repeated formatting never waits for a connection.
+            e.Value = Drawing.Image.FromStream(New System.IO.MemoryStream(New System.Net.WebClient().DownloadData(data)))        ' get the pic formatted.
         End If
         ' For the us setting, the Listen Now link is blanked on rows whose sirca value is "Yes".
         If (DataGridView1.Columns(e.ColumnIndex).Name.Equals("listen") And (DataGridView1.Rows(e.RowIndex).Cells("sirca").Value.ToString = "Yes") And (My.Settings.sinetCountry = "us")) Then          ' we must remove listen now button from sirca channels if the site is US ones for now till we figure out how to make censorship work with jabber awake/back/away etc.

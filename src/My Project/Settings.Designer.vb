@@ -208,6 +208,28 @@ Namespace My
                 Me("MainSongInfoColor") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property sinetPresets() As Global.System.Collections.Specialized.StringCollection
+            Get
+                Return CType(Me("sinetPresets"), Global.System.Collections.Specialized.StringCollection)
+            End Get
+            Set(ByVal value As Global.System.Collections.Specialized.StringCollection)
+                Me("sinetPresets") = value
+            End Set
+        End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+        Public Property sinetSirens() As Global.System.Collections.Specialized.StringCollection
+            Get
+                Return CType(Me("sinetSirens"), Global.System.Collections.Specialized.StringCollection)
+            End Get
+            Set(ByVal value As Global.System.Collections.Specialized.StringCollection)
+                Me("sinetSirens") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

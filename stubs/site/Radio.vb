@@ -49,7 +49,7 @@ Module Radio
                 captchas.TryGetValue(System.IO.Path.GetFileNameWithoutExtension(path), code)
             End SyncLock
             If code Is Nothing Then Return Site.NotFound(address)
-            If path.EndsWith(".wav") Then Return New Site.Reply(Tones(code), "audio/wav")
+            If path.EndsWith(".wav") Then Return New Site.Reply(Tones(code, 0.5), "audio/wav")
             ' Sent as a GIF: Mono's PictureBox loads a JPEG from the web but does not draw it.
             Return Picture(code, 131, 39)
         ElseIf path.StartsWith("/mp/Login/") Then
@@ -60,6 +60,13 @@ Module Radio
                 options &= "<option value=""" & System.Net.WebUtility.HtmlEncode(s.Category & "|" & s.Genre & "|" & s.Stream) & """>" & System.Net.WebUtility.HtmlEncode(s.Name) & "</option>"
             Next
             Return Page("<script>var playerType = ""small"";</script><select name=""stream"">" & options & "</select>")
+        ElseIf path = "/mp/player" AndAlso query.Contains("activity=selectStream") Then
+            Dim stream As String = System.Web.HttpUtility.ParseQueryString(query)("stream")
+            Return Page("<p>Now playing.</p><embed src=""" & origin & "/mp/stream/" & System.Uri.EscapeDataString(stream) & ".asx"" type=""application/x-mplayer2"">")
+        ElseIf path.StartsWith("/mp/stream/") AndAlso path.EndsWith(".asx") Then
+            Return New Site.Reply("<ASX version=""3.0""><ENTRY><REF HREF=""" & origin & path.Replace(".asx", ".wav") & """/></ENTRY></ASX>", "audio/x-ms-wax")
+        ElseIf path.StartsWith("/mp/stream/") AndAlso path.EndsWith(".wav") Then
+            Return New Site.Reply(Tones(System.IO.Path.GetFileNameWithoutExtension(path), 2), "audio/wav")
         ElseIf path = "/mp/player" Then
             Return Page("<script>var playerType = ""large"";</script><p>The player.</p>")
         ElseIf path.EndsWith(".gif") Then
@@ -80,13 +87,16 @@ Module Radio
         End Using
     End Function
 
-    ''' <summary>The audio captcha: a WAV with one tone a character, pitched by the character.</summary>
-    Private Function Tones(ByVal code As String) As Byte()
+    ''' <summary>
+    ''' A WAV with one tone a character, pitched by the character, each the given seconds long:
+    ''' the audio captcha, and the stations' streams.
+    ''' </summary>
+    Private Function Tones(ByVal code As String, ByVal seconds As Double) As Byte()
         Const rate As Integer = 8000
         Dim samples As New List(Of Byte)
         For Each c As Char In code
-            For i As Integer = 0 To rate \ 2 - 1
-                samples.Add(CByte(128 + If(i < rate \ 3, 60 * Math.Sin(2 * Math.PI * (300 + 10 * AscW(c)) * i / rate), 0)))
+            For i As Integer = 0 To CInt(rate * seconds) - 1
+                samples.Add(CByte(128 + If(i < rate * seconds * 0.7, 60 * Math.Sin(2 * Math.PI * (300 + 10 * AscW(c)) * i / rate), 0)))
             Next
         Next
         Using stream As New System.IO.MemoryStream(), w As New System.IO.BinaryWriter(stream)

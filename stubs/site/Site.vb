@@ -44,7 +44,9 @@ Module Site
                 Dim request() As String = lines(0).Split(" "c)
                 Dim host As String = ""
                 Dim length As Integer = 0
+                Dim agent As String = ""
                 For Each line As String In lines
+                    If line.ToLower.StartsWith("user-agent:") Then agent = line.Substring(11).Trim()
                     If line.ToLower.StartsWith("host:") Then host = line.Substring(5).Trim()
                     If line.ToLower.StartsWith("content-length:") Then length = Integer.Parse(line.Substring(15).Trim())
                 Next
@@ -62,7 +64,7 @@ Module Site
                 Catch ex As Exception
                     response = New Reply("<html><body>" & ex.Message & "</body></html>") With {.Status = "500 Internal Server Error"}
                 End Try
-                Console.WriteLine("site: " & request(0) & " " & address.ToString & " -> " & response.Status)
+                Console.WriteLine("site: " & request(0) & " " & address.ToString & " -> " & response.Status & " (" & agent & ")")
                 Dim header As String = "HTTP/1.1 " & response.Status & vbCrLf & "Content-Type: " & response.ContentType & vbCrLf & _
                     "Content-Length: " & response.Body.Length & vbCrLf & "Connection: close" & vbCrLf & vbCrLf
                 Dim headBytes() As Byte = System.Text.Encoding.ASCII.GetBytes(header)

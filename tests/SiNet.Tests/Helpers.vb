@@ -58,6 +58,20 @@ Public Class Helpers
     End Sub
 
     ''' <summary>
+    ''' Waits up to five seconds for the stand-in site to log a request whose line holds text.
+    ''' </summary>
+    Public Shared Function SiteGot(ByVal text As String) As Boolean
+        Dim until As Date = Now.AddSeconds(5)
+        Do
+            Using reader As New IO.StreamReader(New IO.FileStream(Environment.GetEnvironmentVariable("SINET_SITE_LOG"), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
+                If reader.ReadToEnd().Contains(text) Then Return True
+            End Using
+            Pump(100)
+        Loop While Now < until
+        Return False
+    End Function
+
+    ''' <summary>
     ''' Signs in through the login item as a user would, typing a code of the captcha's length.
     ''' </summary>
     Public Shared Sub SignIn()
@@ -72,6 +86,7 @@ Public Class Helpers
 
     ''' <summary>A new main window, signed out, with the settings' defaults for the country and order.</summary>
     Public Shared Sub NewMain()
+        SiNet.My.MyProject.Forms.Main.Close()
         SiNet.My.MyProject.Forms.Main = Nothing
         SiNet.My.MySettings.Default.sinetCountry = "us"
         SiNet.My.MySettings.Default.sinetSortByName = True

@@ -14,6 +14,10 @@ Module Runner
         Dim filter As NUnit.Framework.Interfaces.ITestFilter = NUnit.Framework.Internal.TestFilter.Empty
         If args.Length > 0 Then filter = NUnit.Framework.Internal.TestFilter.FromXml("<filter><test re=""1"">" & System.Security.SecurityElement.Escape(args(0)) & "</test></filter>")
         Dim result As NUnit.Framework.Interfaces.ITestResult = tests.Run(NUnit.Framework.Internal.TestListener.NULL, filter)
+        ' Closing the windows left open ends what they started, such as mplayer.
+        For Each open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
+            open.Close()
+        Next
         Report(result)
         Console.WriteLine("{0} passed, {1} failed", result.PassCount, result.FailCount)
         Return If(result.FailCount = 0 AndAlso result.PassCount > 0, 0, 1)

@@ -6,6 +6,7 @@ Public Class StartTests
 
     <Test>
     Public Sub MainLoadsThroughTheSplashStepsAndShows()
+        SiNet.My.MyProject.Forms.Main.Close()
         SiNet.My.MyProject.Forms.Main = Nothing
         Dim splash As New SiNet.SplashScreen()
         splash.Show()
