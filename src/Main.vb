@@ -95,6 +95,8 @@ Public Class Main
         LabelComboOverLay.BringToFront()
 
         If splash IsNot Nothing Then splash.Invoke(New SplashScreen.UpdateStatusLabel(AddressOf splash.UpdateLabelTextSinetSiren))
+        JabberClient1.User = My.Settings.sinetUser
+        JabberClient1.Connect()
     End Sub
 
     ''' <summary>
@@ -260,6 +262,9 @@ Public Class Main
 
     Private Sub Main_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         mplayerCommand("quit")
+        JabberClient1.Close()
+        ' Taken off the tray now: under Mono, disposing a tray icon that showed a balloon fails.
+        NotifyIconMain.Visible = False
     End Sub
 
     Private Sub PictureBoxPrvStation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxPrvStation.Click
@@ -336,6 +341,115 @@ Public Class Main
             End If
         Next
         MessageBox.Show("Log in to listen to " & CType(sender, ToolStripItem).Text & ".", "- SiNet Info -", MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
+    ''' The songs heard this session, "time  station  artist - title", for the song archive.
+    ''' </summary>
+    Private songArchive As New List(Of String)
+
+    ''' <summary>
+    ''' The song feed: one message a song on any channel, "channel|artist|title". A song on the
+    ''' current station's channel is shown, kept in the archive and looked up for its album; any
+    ''' song may raise a siren.
+    ''' </summary>
+    Private Sub JabberClient1_OnMessage(ByVal sender As Object, ByVal msg As jabber.protocol.client.Message) Handles JabberClient1.OnMessage
+        Dim song() As String = msg.Body.Split("|"c)
+        If song.Length < 3 Then Exit Sub
+        checkSirens(Val(song(0)), song(1), song(2))
+        If currentStation Is Nothing OrElse Val(ReturnNonAlpha(currentStation.Replace(getStationName(currentStation), ""))) <> Val(song(0)) Then Exit Sub
+        artist = song(1)
+        title = song(2)
+        If My.Settings.sinetShowSongName Then
+            LabelSongArtist.Text = artist
+            LabelSongTitle.Text = title
+        End If
+        songArchive.Add(Now.ToShortTimeString & "  " & getStationName(currentStation) & "  " & artist & " - " & title)
+        ShowSongArchiveToolStripMenuItem.Enabled = True
+        If My.Settings.sinetMoreInfo Then
+            Try
+                If getAmazonAlbumCover(artist, title) = 5 Then noResults("Sorry, no album was found for this song.")
+            Catch ex As Exception
+                writeLog(2, "Album lookup failed: " & ex.Message, True)
+                noResults("Sorry, the album information could not be loaded.")
+            End Try
+        End If
+        doSetHeights()
+    End Sub
+
+    ''' <summary>
+    ''' A siren is "station|artist|title", a blank part matching anything. A song that matches
+    ''' one raises the tray balloon and joins the recent sirens.
+    ''' </summary>
+    Private Sub checkSirens(ByVal channel As Integer, ByVal songArtist As String, ByVal songTitle As String)
+        If My.Settings.sinetSirens Is Nothing Then Exit Sub
+        Dim station As String = xmlGetStationName(channel)
+        For Each siren As String In My.Settings.sinetSirens
+            Dim part() As String = siren.Split("|"c)
+            If (part(0) = "" OrElse part(0).ToLower = station.ToLower) AndAlso (part(1) = "" OrElse part(1).ToLower = songArtist.ToLower) AndAlso (part(2) = "" OrElse part(2).ToLower = songTitle.ToLower) Then
+                Dim found As String = songArtist & " - " & songTitle & " on " & station
+                NotifyIconMain.BalloonTipText = found
+                NotifyIconMain.ShowBalloonTip(10000)
+                ToolStripComboBoxRecentSirens.Items.Insert(0, found)
+                ToolStripComboBoxRecentSirens.Enabled = True
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    Private Sub ToolStripComboBoxRecentSirens_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripComboBoxRecentSirens.SelectedIndexChanged
+        Dim found As String = ToolStripComboBoxRecentSirens.SelectedItem
+        If found Is Nothing Then Exit Sub
+        Dim station As String = found.Substring(found.LastIndexOf(" on ") + 4)
+        For Each item As String In ComboStreamBox.Items
+            If getStationName(item) = station Then
+                ComboStreamBox.SelectedItem = item
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    Private Sub AddArtistSirenMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddArtistSirenMenuItem.Click, AddTitleOnlySirenMenuItem.Click, AddArtistTitleSirenMenuItem.Click, AddStationArtistSirenMenuItem.Click, AddStationArtistTitleSirenMenuItem.Click, AddStationTitleSirenMenuItem.Click
+        If currentStation Is Nothing OrElse title = "" Then Exit Sub
+        Dim station As String = ""
+        Dim sirenArtist As String = ""
+        Dim sirenTitle As String = ""
+        If sender Is AddStationArtistSirenMenuItem OrElse sender Is AddStationArtistTitleSirenMenuItem OrElse sender Is AddStationTitleSirenMenuItem Then station = getStationName(currentStation)
+        If sender IsNot AddTitleOnlySirenMenuItem AndAlso sender IsNot AddStationTitleSirenMenuItem Then sirenArtist = artist
+        If sender IsNot AddArtistSirenMenuItem AndAlso sender IsNot AddStationArtistSirenMenuItem Then sirenTitle = title
+        Dim siren As String = station & "|" & sirenArtist & "|" & sirenTitle
+        If MessageBox.Show("Raise a siren for " & siren.Replace("||", "|any|").Trim("|"c).Replace("|", ", ") & "?", "- SiNet Siren -", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.Yes Then Exit Sub
+        If My.Settings.sinetSirens Is Nothing Then My.Settings.sinetSirens = New System.Collections.Specialized.StringCollection()
+        If Not My.Settings.sinetSirens.Contains(siren) Then My.Settings.sinetSirens.Add(siren)
+    End Sub
+
+    Private Sub SongAlertsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SongAlertsToolStripMenuItem.Click
+        If My.Settings.sinetSirens Is Nothing Then My.Settings.sinetSirens = New System.Collections.Specialized.StringCollection()
+        Using sirens As New ListDialog("- SiNet Song Alerts -", My.Settings.sinetSirens, My.Settings.sinetSirens)
+            sirens.ShowDialog()
+        End Using
+    End Sub
+
+    Private Sub ShowSongArchiveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowSongArchiveToolStripMenuItem.Click
+        Using archive As New ListDialog("- SiNet Song Archive -", songArchive)
+            archive.ShowDialog()
+        End Using
+    End Sub
+
+    Private Sub LinkLabelBuy_LinkClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LinkLabelBuy.LinkClicked, PictureBoxAlbumArt.Click
+        openWebPage(buyURL)
+    End Sub
+
+    Private Sub LinkLabelBuyMP3_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelBuyMP3.LinkClicked
+        openWebPage(buyMP3)
+    End Sub
+
+    Private Sub PictureBoxScrollUp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxScrollUp.Click
+        ListBoxTracks.TopIndex = Math.Max(0, ListBoxTracks.TopIndex - 1)
+    End Sub
+
+    Private Sub PictureBoxScrollDown_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxScrollDown.Click
+        ListBoxTracks.TopIndex = ListBoxTracks.TopIndex + 1
     End Sub
 
 End Class

@@ -15,7 +15,7 @@ if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:77
 fi
 port=$(python3 -c 'import socket; s=socket.socket(); s.bind(("127.0.0.1", 0)); print(s.getsockname()[1])')
-mono stubs/site/bin/out/site.exe "$port" > stubs/site/bin/site.log 2>&1 & pids+=($!)
+mono stubs/site/bin/out/site.exe "$port" "${SONG_SECONDS:-20}" > stubs/site/bin/site.log 2>&1 & pids+=($!)
 export SINET_SITE_LOG="$PWD/stubs/site/bin/site.log"
 export http_proxy="http://127.0.0.1:$port"
 # Settings the program saves stay out of the user's own folders.

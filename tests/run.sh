@@ -5,6 +5,7 @@
 set -euo pipefail
 cd "$(dirname "$0")/.."
 dotnet build tests/SiNet.Tests/SiNet.Tests.vbproj --nologo -v q
-source stubs/env.sh
+# Songs change only when a test posts one.
+SONG_SECONDS=3600 source stubs/env.sh
 cd tests/SiNet.Tests/bin/Debug/net48
 mono SiNet.Tests.exe "$@"

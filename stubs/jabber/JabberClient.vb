@@ -61,15 +61,15 @@ Namespace jabber.client
         End Sub
 
         ' The feed answers "after=N" with the newest message number on its first line, then one
-        ' line "number<TAB>body" for each message numbered above N; N = -1 asks for the number only.
+        ' line "number<TAB>body" for each message numbered above N; without N, the number only.
         Private Sub Poll()
-            Dim lastSeen As Integer = -1
+            Dim lastSeen As Integer? = Nothing
             While connected
                 Try
                     Using web As New System.Net.WebClient()
-                        Dim lines() As String = web.DownloadString("http://" & Server & "/feed?after=" & lastSeen).Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+                        Dim lines() As String = web.DownloadString("http://" & Server & "/feed?after=" & If(lastSeen.HasValue, lastSeen.ToString, "")).Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
                         Dim newest As Integer = Integer.Parse(lines(0).Trim())
-                        If lastSeen >= 0 Then
+                        If lastSeen.HasValue Then
                             For i As Integer = 1 To lines.Length - 1
                                 Dim parts() As String = lines(i).Split(New Char() {ControlChars.Tab}, 2)
                                 Deliver(New jabber.protocol.client.Message With {.Body = parts(1).TrimEnd(ControlChars.Cr)})

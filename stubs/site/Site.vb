@@ -1,7 +1,7 @@
 ' Stand-in for every web host the program names. The program reaches it as its http_proxy, so
 ' each request arrives with the whole address and is answered by its host. It is a plain
 ' stand-in, not a copy of those services: it serves just the pages and data that the program
-' reads. Run: mono site.exe <port>; each request is logged on standard output.
+' reads. Run: mono site.exe <port> [seconds a song, 20]; each request is logged on standard output.
 
 Module Site
 
@@ -28,6 +28,7 @@ Module Site
     Sub Main(ByVal args As String())
         Dim listener As New System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, Integer.Parse(args(0)))
         listener.Start()
+        Feed.Start(If(args.Length > 1, Integer.Parse(args(1)), 20))
         Console.WriteLine("site: listening on 127.0.0.1:" & args(0))
         While True
             Dim client As System.Net.Sockets.TcpClient = listener.AcceptTcpClient()
@@ -96,6 +97,10 @@ Module Site
                 Return New Reply("<html><head><title>Search</title></head><body>Search</body></html>")
             Case "www.sirius.com", "www.siriuscanada.ca"
                 Return Radio.Answer(method, address)
+            Case "chat-server.example"
+                Return Feed.Answer(address)
+            Case "ecs.amazonaws.com"
+                Return Albums.Answer(address)
             Case "website.example"
                 If address.AbsolutePath = "/version.txt" Then Return New Reply(DataText("version.txt"), "text/plain")
                 Return New Reply("<html><body>SiNet: the latest version to download.</body></html>")

@@ -72,6 +72,16 @@ Public Class Helpers
     End Function
 
     ''' <summary>
+    ''' Posts a song to the stand-in song feed, then keeps the message loop going until done.
+    ''' </summary>
+    Public Shared Sub PostSong(ByVal channel As Integer, ByVal artist As String, ByVal title As String, ByVal done As Func(Of Boolean))
+        Using web As New Net.WebClient()
+            web.DownloadString("http://chat-server.example/post?channel=" & channel & "&artist=" & Uri.EscapeDataString(artist) & "&title=" & Uri.EscapeDataString(title))
+        End Using
+        Pump(8000, done)
+    End Sub
+
+    ''' <summary>
     ''' Signs in through the login item as a user would, typing a code of the captcha's length.
     ''' </summary>
     Public Shared Sub SignIn()
