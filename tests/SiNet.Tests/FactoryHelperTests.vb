@@ -1,5 +1,5 @@
 ''' <summary>
-''' The public helpers that must stay right (job 16).
+''' The public helpers that must stay right (job 16): the hash, digits, the lineup lookups.
 ''' </summary>
 <TestFixture>
 Public Class FactoryHelperTests
@@ -14,6 +14,16 @@ Public Class FactoryHelperTests
     Public Sub ReturnNonAlphaKeepsDigitsOrGivesNothing()
         Assert.That(SiNet.Factory.ReturnNonAlpha("Ch 34!"), [Is].EqualTo("34"))
         Assert.That(SiNet.Factory.ReturnNonAlpha("Lithium"), [Is].Null)
+    End Sub
+
+    <Test>
+    Public Sub StationInfoComesFromTheLineupThroughTheKeyAliases()
+        ' "heart&soul" reaches the lineup key "heartandsoul" only through its alias.
+        Assert.That(SiNet.Factory.getStationInfo("heart&soul"), Does.StartWith("Heart & Soul|051|Adult R&B hits.|"))
+        Assert.That(SiNet.Factory.getStationInfo("Hair Nation"), Does.StartWith("Hair Nation|039|"))
+        Assert.That(SiNet.Factory.getStationInfo("thepulse"), [Is].Null)
+        Assert.That(SiNet.Factory.xmlGetStationName(34), [Is].EqualTo("Lithium"))
+        Assert.That(SiNet.Factory.xmlGetStationName(11), [Is].Empty)
     End Sub
 
 End Class
