@@ -336,8 +336,8 @@ Module Factory
 			Else
 				writeLog(5, "Running in Mono, no ActiveX support!", True)
 				' Under Mono an external mplayer is started only once per session, tracked by
-				' mplayerOpen. The player stand-in keeps the URL and play state for the buttons.
-				' It stays open (-idle) and takes each stream, and Stop and Mute, on its standard input.
+				' mplayerOpen. It stays open (-idle) and takes each stream, Stop and Mute on its
+				' standard input; AxWindowsMediaPlayer1 keeps the URL and play state for the buttons.
 				If Main.mplayerOpen = False Then
 					Dim myMPlayerParms As String = "-slave -idle -really-quiet -nojoystick -nolirc -user-agent NSPlayer -nomouseinput -ao esd,alsa,oss -prefer-ipv4 -cache 32"
 					Dim mystartmp As Process = New Process
