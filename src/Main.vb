@@ -334,14 +334,24 @@ Public Class Main
     End Sub
 
     Private Sub PresetItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not tuneStation(CType(sender, ToolStripItem).Text) Then
+            MessageBox.Show("Log in to listen to " & CType(sender, ToolStripItem).Text & ".", "- SiNet Info -", MessageBoxButtons.OK, MessageBoxIcon.Information)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Selects, and so plays, the station list's item of the named station; False when the list
+    ''' has none.
+    ''' </summary>
+    Private Function tuneStation(ByVal station As String) As Boolean
         For Each item As String In ComboStreamBox.Items
-            If getStationName(item) = CType(sender, ToolStripItem).Text Then
+            If getStationName(item) = station Then
                 ComboStreamBox.SelectedItem = item
-                Exit Sub
+                Return True
             End If
         Next
-        MessageBox.Show("Log in to listen to " & CType(sender, ToolStripItem).Text & ".", "- SiNet Info -", MessageBoxButtons.OK, MessageBoxIcon.Information)
-    End Sub
+        Return False
+    End Function
 
     ''' <summary>
     ''' The songs heard this session, "time  station  artist - title", for the song archive.
@@ -400,13 +410,7 @@ Public Class Main
     Private Sub ToolStripComboBoxRecentSirens_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripComboBoxRecentSirens.SelectedIndexChanged
         Dim found As String = ToolStripComboBoxRecentSirens.SelectedItem
         If found Is Nothing Then Exit Sub
-        Dim station As String = found.Substring(found.LastIndexOf(" on ") + 4)
-        For Each item As String In ComboStreamBox.Items
-            If getStationName(item) = station Then
-                ComboStreamBox.SelectedItem = item
-                Exit Sub
-            End If
-        Next
+        tuneStation(found.Substring(found.LastIndexOf(" on ") + 4))
     End Sub
 
     Private Sub AddArtistSirenMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddArtistSirenMenuItem.Click, AddTitleOnlySirenMenuItem.Click, AddArtistTitleSirenMenuItem.Click, AddStationArtistSirenMenuItem.Click, AddStationArtistTitleSirenMenuItem.Click, AddStationTitleSirenMenuItem.Click
