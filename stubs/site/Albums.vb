@@ -13,8 +13,7 @@ Module Albums
         End If
         Dim query As System.Collections.Specialized.NameValueCollection = System.Web.HttpUtility.ParseQueryString(address.Query)
         Dim items As New System.Text.StringBuilder()
-        For Each line As String In Site.DataText("catalog.txt").Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
-            Dim f() As String = line.Trim().Split("|"c)
+        For Each f As String() In Site.DataRows("catalog.txt")
             If f(0) = "album" AndAlso query("SearchIndex") = "Music" AndAlso f(1).ToLower() = ("" & query("Artist")).ToLower() Then
                 items.Append("<Item><ASIN>" & f(5) & "</ASIN><DetailPageURL>http://www.amazon.com/dp/" & f(5) & "</DetailPageURL>" & _
                     "<MediumImage><URL>http://ecs.amazonaws.com/images/" & f(5) & ".gif</URL><Height>160</Height><Width>160</Width></MediumImage>" & _

@@ -15,11 +15,9 @@ Module Feed
 
     Private Sub NextSongs(ByVal state As Object)
         Dim songs As New Dictionary(Of String, List(Of String))
-        For Each line As String In Site.DataText("playlist.txt").Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
-            If line.StartsWith("#") Then Continue For
-            Dim channel As String = line.Split("|"c)(0)
-            If Not songs.ContainsKey(channel) Then songs(channel) = New List(Of String)
-            songs(channel).Add(line.Trim())
+        For Each f As String() In Site.DataRows("playlist.txt")
+            If Not songs.ContainsKey(f(0)) Then songs(f(0)) = New List(Of String)
+            songs(f(0)).Add(String.Join("|", f))
         Next
         SyncLock messages
             For Each channel As String In songs.Keys

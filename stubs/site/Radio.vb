@@ -14,9 +14,7 @@ Module Radio
 
     Public Function Stations() As List(Of Station)
         Dim list As New List(Of Station)
-        For Each line As String In Site.DataText("stations.txt").Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
-            If line.StartsWith("#") Then Continue For
-            Dim f() As String = line.Trim().Split("|"c)
+        For Each f As String() In Site.DataRows("stations.txt")
             list.Add(New Station With {.Category = f(0), .Genre = f(1), .Stream = f(2), .Name = f(3), .Channel = Integer.Parse(f(4))})
         Next
         Return list

@@ -91,6 +91,15 @@ Module Site
         Return System.IO.File.ReadAllText(System.IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data", name))
     End Function
 
+    ''' <summary>A data file's lines, each split at "|"; blank and "#" comment lines left out.</summary>
+    Public Function DataRows(ByVal name As String) As List(Of String())
+        Dim rows As New List(Of String())
+        For Each line As String In DataText(name).Split(New Char() {ControlChars.Lf}, StringSplitOptions.RemoveEmptyEntries)
+            If line.Trim() <> "" AndAlso Not line.StartsWith("#") Then rows.Add(line.Trim().Split("|"c))
+        Next
+        Return rows
+    End Function
+
     Public Function Answer(ByVal method As String, ByVal address As System.Uri, ByVal body As String) As Reply
         Select Case address.Host
             Case "www.google.com"
