@@ -8,8 +8,11 @@ Partial Class Main
         Try
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
-                ' The designer makes this box but puts it on no strip, which would dispose it.
+                ' The designer makes this box but puts it on no strip, which would dispose it, and
+                ' Mono's menus do not dispose what their drop-downs hold. Left to the finalizer,
+                ' either box fails once the display is gone.
                 RecentSirensComboBoxMenuItem.Dispose()
+                AmazonItemToolStripTextBox.Dispose()
             End If
         Finally
             MyBase.Dispose(disposing)

@@ -246,6 +246,12 @@ Public Class Main
     Private Sub ComboStreamBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboStreamBox.SelectedIndexChanged
         If ComboStreamBox.SelectedItem Is Nothing OrElse ComboStreamBox.SelectedItem = currentStation Then Exit Sub
         LabelComboOverLay.Visible = False
+        ' Under Mono a logo still loading makes getStreamDetails' next ImageLocation fail: its load
+        ' is cancelled, and the message loop runs until the cancel has landed.
+        StreamImage.CancelAsync()
+        While StreamImage.ImageLocation <> "" AndAlso StreamImage.ImageLocation <> loadedLogo
+            Application.DoEvents()
+        End While
         Dim station As String = getStationName(ComboStreamBox.SelectedItem)
         writeLog(3, "Tuning " & station & "...", False)
         If getURL(getLandingPage(thePlayerURL, station)) <> "0" Then Exit Sub
@@ -258,6 +264,15 @@ Public Class Main
         End If
         currentStation = ComboStreamBox.SelectedItem
         StopControlsContextMenuItem.Text = ButtonStop.Text
+    End Sub
+
+    ''' <summary>
+    ''' The logo whose load has ended: StreamImage's ImageLocation when its last LoadCompleted came.
+    ''' </summary>
+    Private loadedLogo As String
+
+    Private Sub StreamImage_LoadCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles StreamImage.LoadCompleted
+        loadedLogo = StreamImage.ImageLocation
     End Sub
 
     Private Sub Main_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed

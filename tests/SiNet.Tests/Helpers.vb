@@ -17,9 +17,9 @@ Public Class Helpers
 
     ''' <summary>
     ''' Answers the next modal dialog the program shows: fill runs on it first, then it closes
-    ''' with the given result.
+    ''' with the given result. Stopping the timer it returns cancels the answer.
     ''' </summary>
-    Public Shared Sub AnswerDialog(ByVal result As DialogResult, Optional ByVal fill As Action(Of Form) = Nothing)
+    Public Shared Function AnswerDialog(ByVal result As DialogResult, Optional ByVal fill As Action(Of Form) = Nothing) As Timer
         Dim timer As New Timer With {.Interval = 100}
         Dim seen As Form = Nothing
         ' A dialog is answered on the tick after the one that first saw it, once its Load is over.
@@ -36,7 +36,8 @@ Public Class Helpers
                                    Next
                                End Sub
         timer.Start()
-    End Sub
+        Return timer
+    End Function
 
     ''' <summary>Keeps the message loop going for a while, so that timers and feeds can run.</summary>
     Public Shared Sub Pump(ByVal milliseconds As Integer, Optional ByVal done As Func(Of Boolean) = Nothing)

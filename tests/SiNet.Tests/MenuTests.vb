@@ -78,6 +78,7 @@ Public Class MenuTests
         Helpers.AnswerDialog(DialogResult.Yes)
         main.ExitContextMenuItem.PerformClick()
         Assert.That(main.Visible, [Is].False)
+        Assert.That(main.AmazonItemToolStripTextBox.IsDisposed, [Is].True, "left to Mono's finalizer, it fails at exit")
     End Sub
 
     <Test>

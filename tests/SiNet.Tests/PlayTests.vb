@@ -36,6 +36,21 @@ Public Class PlayTests
     End Sub
 
     <Test>
+    Public Sub AStationChangeCancelsTheLogoStillLoading()
+        ' A server that never answers keeps the logo's load pending.
+        Dim silent As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        silent.Start()
+        main.StreamImage.ImageLocation = "http://127.0.0.1:" & CType(silent.LocalEndpoint, Net.IPEndPoint).Port & "/logo.gif"
+        Dim shown As String = Nothing
+        Dim answer As Timer = Helpers.AnswerDialog(DialogResult.OK, Sub(dialog) shown = dialog.Text)
+        main.ComboStreamBox.SelectedItem = "Octane (037)"
+        answer.Stop()
+        silent.Stop()
+        Assert.That(shown, [Is].Null, "no error box")
+        Assert.That(main.AxWindowsMediaPlayer1.URL, [Does].EndWith("octane.asx"))
+    End Sub
+
+    <Test>
     Public Sub StopPlayMuteAndVolumeReachThePlayer()
         main.ComboStreamBox.SelectedItem = "Octane (037)"
         main.ButtonStop.PerformClick()

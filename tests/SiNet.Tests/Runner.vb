@@ -1,5 +1,5 @@
 ''' <summary>
-''' Runs every test of this assembly in this process and on this thread, so that the program's
+''' Runs every test of this assembly in this process, so that the program's
 ''' folder (Application.StartupPath), where station_info.xml lies, is this one. Prints each
 ''' test's outcome, each failure's message and a closing line "N passed, N failed"; the exit
 ''' code is 1 when any test failed. An argument runs only the tests whose full names match it
@@ -14,10 +14,6 @@ Module Runner
         Dim filter As NUnit.Framework.Interfaces.ITestFilter = NUnit.Framework.Internal.TestFilter.Empty
         If args.Length > 0 Then filter = NUnit.Framework.Internal.TestFilter.FromXml("<filter><test re=""1"">" & System.Security.SecurityElement.Escape(args(0)) & "</test></filter>")
         Dim result As NUnit.Framework.Interfaces.ITestResult = tests.Run(NUnit.Framework.Internal.TestListener.NULL, filter)
-        ' Closing the windows left open ends what they started, such as mplayer.
-        For Each open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
-            open.Close()
-        Next
         Report(result)
         Console.WriteLine("{0} passed, {1} failed", result.PassCount, result.FailCount)
         Return If(result.FailCount = 0 AndAlso result.PassCount > 0, 0, 1)
@@ -35,3 +31,20 @@ Module Runner
     End Sub
 
 End Module
+
+''' <summary>
+''' After the last test, on the thread that ran the tests and so made the windows: closing the
+''' windows left open disposes them while the display is there, and ends what they started,
+''' such as mplayer. Closed from another thread, they would be left for Mono's finalizers.
+''' </summary>
+<SetUpFixture>
+Public Class CloseWindowsLeftOpen
+
+    <OneTimeTearDown>
+    Public Sub CloseAll()
+        For Each open As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form)())
+            open.Close()
+        Next
+    End Sub
+
+End Class
