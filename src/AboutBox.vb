@@ -39,7 +39,7 @@ Public NotInheritable Class AboutBox
     End Sub
 
     Private Sub LinkLabelMinotroRenvirio_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelMinotroRenvirio.LinkClicked
-        Process.Start("mailto:contributor@mail.example")
+        Main.openWebPage("mailto:contributor@mail.example")
     End Sub
 
     Private Sub PictureBoxClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxClose.Click
@@ -90,10 +90,10 @@ Public NotInheritable Class AboutBox
 
     Private Sub LinkLabelBoomy_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabelBoomy.LinkClicked
 
-        ' A failed browser launch is ignored, so the click does nothing.
+        ' openWebPage logs a failed browser launch, so the click does nothing else.
         Try
 
-            Process.Start("http://iconartist.example")
+            Main.openWebPage("http://iconartist.example")
 
         Catch ex As Exception
 

@@ -122,11 +122,16 @@ Public Class Main
     End Sub
 
     ''' <summary>
-    ''' Opens a page in the desktop's browser; where none is set up, the log says so.
+    ''' Opens a page in the desktop's browser; where none is set up, the log says so. Under Mono
+    ''' xdg-open is handed the address, since Mono's Process.Start(url) takes it for a program.
     ''' </summary>
     Public Sub openWebPage(ByVal url As String)
         Try
-            Process.Start(url)
+            If IsRunningOnMono() Then
+                Process.Start(New ProcessStartInfo("xdg-open", """" & url & """") With {.UseShellExecute = False})
+            Else
+                Process.Start(url)
+            End If
         Catch ex As Exception
             writeLog(2, "Could not open " & url & ": " & ex.Message, True)
         End Try
@@ -140,7 +145,10 @@ Public Class Main
         openWebPage(theCountryURL)
     End Sub
 
-    Private Sub AmazonItemToolStripTextBox_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles AmazonItemToolStripTextBox.KeyDown
+    ''' <summary>
+    ''' On KeyUp: under Mono the drop-down takes Enter's KeyDown, and the box gets only its KeyUp.
+    ''' </summary>
+    Private Sub AmazonItemToolStripTextBox_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles AmazonItemToolStripTextBox.KeyUp
         If e.KeyCode = Keys.Enter Then
             openWebPage("http://www.amazon.com/dp/" & AmazonItemToolStripTextBox.Text.Trim())
         End If

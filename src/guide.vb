@@ -45,7 +45,7 @@ Public Class Guide
             url = DataGridView1.Rows(e.RowIndex).Cells("url").Value.ToString
 
             If url.Contains("http://") Then                'so it's a valid url, load the page
-                System.Diagnostics.Process.Start(url)
+                Main.openWebPage(url)
             Else                'otherwise inform user that the URL was corrupted
                 MessageBox.Show("Sorry, Invalid URL.", "- SiNet Error -", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If

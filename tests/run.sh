@@ -7,5 +7,8 @@ cd "$(dirname "$0")/.."
 dotnet build tests/SiNet.Tests/SiNet.Tests.vbproj --nologo -v q
 # Songs change only when a test posts one.
 SONG_SECONDS=3600 source stubs/env.sh
+# xdg-open hands each page the program opens to this recorder.
+export BROWSER="$PWD/tests/record-page.sh" SINET_PAGES="$PWD/tests/SiNet.Tests/bin/pages.txt"
+: > "$SINET_PAGES"
 cd tests/SiNet.Tests/bin/Debug/net48
 mono SiNet.Tests.exe "$@"

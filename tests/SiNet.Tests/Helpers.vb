@@ -1,19 +1,8 @@
 ''' <summary>
-''' What the tests share: reading the log, answering the program's modal dialogs, raising
-''' events and pumping the message loop.
+''' What the tests share: reading the site's log and the pages opened, answering the program's
+''' modal dialogs, raising events and pumping the message loop.
 ''' </summary>
 Public Class Helpers
-
-    ''' <summary>
-    ''' The log lines written since the last call. With no desktop browser here, each page the
-    ''' program opens shows in the log as "Could not open <url>".
-    ''' </summary>
-    Public Shared Function NewLog() As String
-        Dim box As TextBox = SiNet.My.MyProject.Forms.AppLogForm.TextBoxWebInfo
-        Dim text As String = box.Text
-        box.Clear()
-        Return text
-    End Function
 
     ''' <summary>
     ''' Answers the next modal dialog the program shows: fill runs on it first, then it closes
@@ -62,10 +51,22 @@ Public Class Helpers
     ''' Waits up to five seconds for the stand-in site to log a request whose line holds text.
     ''' </summary>
     Public Shared Function SiteGot(ByVal text As String) As Boolean
+        Return Recorded("SINET_SITE_LOG", Function(record) record.Contains(text))
+    End Function
+
+    ''' <summary>
+    ''' Waits up to five seconds for xdg-open to hand url to the browser, which tests/run.sh
+    ''' points at a script that records each address it is given.
+    ''' </summary>
+    Public Shared Function Opened(ByVal url As String) As Boolean
+        Return Recorded("SINET_PAGES", Function(record) Array.IndexOf(record.Split(ControlChars.Lf), url) >= 0)
+    End Function
+
+    Private Shared Function Recorded(ByVal file As String, ByVal found As Func(Of String, Boolean)) As Boolean
         Dim until As Date = Now.AddSeconds(5)
         Do
-            Using reader As New IO.StreamReader(New IO.FileStream(Environment.GetEnvironmentVariable("SINET_SITE_LOG"), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
-                If reader.ReadToEnd().Contains(text) Then Return True
+            Using reader As New IO.StreamReader(New IO.FileStream(Environment.GetEnvironmentVariable(file), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite))
+                If found(reader.ReadToEnd()) Then Return True
             End Using
             Pump(100)
         Loop While Now < until

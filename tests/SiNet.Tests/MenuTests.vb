@@ -104,14 +104,22 @@ Public Class MenuTests
     <Test>
     Public Sub WebLinksOpenTheirPages()
         Dim main As SiNet.Main = Helpers.Main
-        Helpers.NewLog()
         main.WebsiteToolStripMenuItem.PerformClick()
-        Assert.That(Helpers.NewLog(), Does.Contain("http://website.example/"))
+        Assert.That(Helpers.Opened("http://website.example/"), [Is].True)
         Helpers.Raise(main.PictureBox1, "OnClick")
-        Assert.That(Helpers.NewLog(), Does.Contain(main.theCountryURL))
+        Assert.That(Helpers.Opened(main.theCountryURL), [Is].True)
         main.AmazonItemToolStripTextBox.Text = "B000002UAL"
-        Helpers.Raise(main.AmazonItemToolStripTextBox, "OnKeyDown", New KeyEventArgs(Keys.Enter))
-        Assert.That(Helpers.NewLog(), Does.Contain("http://www.amazon.com/dp/B000002UAL"))
+        Helpers.Raise(main.AmazonItemToolStripTextBox, "OnKeyUp", New KeyEventArgs(Keys.Enter))
+        Assert.That(Helpers.Opened("http://www.amazon.com/dp/B000002UAL"), [Is].True)
+    End Sub
+
+    <Test>
+    Public Sub AboutLinksOpenTheirPages()
+        Dim about As SiNet.AboutBox = SiNet.My.MyProject.Forms.AboutBox
+        Helpers.Raise(about.LinkLabelMinotroRenvirio, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(about.LinkLabelMinotroRenvirio.Links(0)))
+        Assert.That(Helpers.Opened("mailto:contributor@mail.example"), [Is].True)
+        Helpers.Raise(about.LinkLabelBoomy, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(about.LinkLabelBoomy.Links(0)))
+        Assert.That(Helpers.Opened("http://iconartist.example"), [Is].True)
     End Sub
 
     <Test>
@@ -120,9 +128,8 @@ Public Class MenuTests
         main.ToolStripStatusLabelUpdate.Visible = False
         Helpers.Raise(main.UpdateCheckTimer, "OnTick")
         Assert.That(main.ToolStripStatusLabelUpdate.Visible, [Is].True, "the stand-in site serves 1.1.0.0")
-        Helpers.NewLog()
         Helpers.Raise(main.ToolStripStatusLabelUpdate, "OnClick")
-        Assert.That(Helpers.NewLog(), Does.Contain("http://website.example/download/"))
+        Assert.That(Helpers.Opened("http://website.example/download/"), [Is].True)
     End Sub
 
 End Class

@@ -83,6 +83,8 @@ Public Class PlayTests
         For i As Integer = 0 To grid.Rows.Count - 1
             If grid.Rows(i).Cells("station_name").Value.ToString = "Hair Nation" Then row = i
         Next
+        Helpers.Raise(grid, "OnCellContentClick", New DataGridViewCellEventArgs(grid.Columns("url_link").Index, row))
+        Assert.That(Helpers.Opened(grid.Rows(row).Cells("url").Value.ToString), [Is].True, "Official Site")
         ' Hair Nation is the first item of the station list sorted by name.
         Helpers.Raise(grid, "OnCellContentClick", New DataGridViewCellEventArgs(grid.Columns("listen").Index, row))
         Assert.That(main.ComboStreamBox.SelectedItem, [Is].EqualTo("Hair Nation (039)"))

@@ -29,12 +29,11 @@ Public Class SongTests
         Assert.That(main.LinkLabelBuyMP3.Text, [Is].EqualTo("Buy The MP3 $0.99!!"))
         Assert.That(main.PanelBadBadBadFixMeASAP.Visible, [Is].True, "13 tracks bring the scroll arrows")
 
-        Helpers.NewLog()
         Helpers.Raise(main.PictureBoxAlbumArt, "OnClick")
+        Assert.That(Helpers.Opened("http://www.amazon.com/dp/B0SINET001"), [Is].True)
         main.LinkLabelBuyMP3.Links(0).Visited = False
         Helpers.Raise(main.LinkLabelBuyMP3, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(main.LinkLabelBuyMP3.Links(0)))
-        Dim opened As String = Helpers.NewLog()
-        Assert.That(opened, Does.Contain("http://www.amazon.com/dp/B0SINET001").And.Contain("http://www.amazon.com/dp/B0SINET101"))
+        Assert.That(Helpers.Opened("http://www.amazon.com/dp/B0SINET101"), [Is].True)
 
         Helpers.Raise(main.PictureBoxScrollDown, "OnClick")
         Assert.That(main.ListBoxTracks.TopIndex, [Is].EqualTo(1))
