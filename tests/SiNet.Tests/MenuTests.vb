@@ -82,6 +82,19 @@ Public Class MenuTests
     End Sub
 
     <Test>
+    Public Sub SettingsChangedAfterTheLastSaveAreSavedAtExit()
+        Dim main As SiNet.Main = Helpers.Main
+        settings.sinetVolumeLevel = 75
+        settings.Save()
+        main.TrackBarVolume.Value = 33
+        Helpers.Raise(main.TrackBarVolume, "OnScroll")
+        ' What My.Application does once the main window has closed.
+        GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetMethod("OnShutdown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(SiNet.My.MyProject.Application, Nothing)
+        settings.Reload()
+        Assert.That(settings.sinetVolumeLevel, [Is].EqualTo(33))
+    End Sub
+
+    <Test>
     Public Sub ViewItemsToggleTheirPanelsAndResize()
         Dim main As SiNet.Main = Helpers.Main
         main.ComboStreamBox.Enabled = True
