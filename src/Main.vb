@@ -122,8 +122,8 @@ Public Class Main
     End Sub
 
     ''' <summary>
-    ''' Opens a page in the desktop's browser; where none is set up, the log says so. Under Mono
-    ''' xdg-open is handed the address, since Mono's Process.Start(url) takes it for a program.
+    ''' Opens a page in the desktop's browser; where that cannot start, the log says so. Under
+    ''' Mono xdg-open is handed the address, since Mono's Process.Start(url) takes it for a program.
     ''' </summary>
     Public Sub openWebPage(ByVal url As String)
         Try

@@ -83,11 +83,12 @@ Public Class PlayTests
         For i As Integer = 0 To grid.Rows.Count - 1
             If grid.Rows(i).Cells("station_name").Value.ToString = "Hair Nation" Then row = i
         Next
-        Helpers.Raise(grid, "OnCellContentClick", New DataGridViewCellEventArgs(grid.Columns("url_link").Index, row))
-        Assert.That(Helpers.Opened(grid.Rows(row).Cells("url").Value.ToString), [Is].True, "Official Site")
+        Dim site As String = grid.Rows(row).Cells("url").Value.ToString
         ' Hair Nation is the first item of the station list sorted by name.
         Helpers.Raise(grid, "OnCellContentClick", New DataGridViewCellEventArgs(grid.Columns("listen").Index, row))
         Assert.That(main.ComboStreamBox.SelectedItem, [Is].EqualTo("Hair Nation (039)"))
+        Helpers.Raise(grid, "OnCellContentClick", New DataGridViewCellEventArgs(grid.Columns("url_link").Index, row))
+        Assert.That(Helpers.Opened(site), [Is].True, "Official Site")
         guide.Close()
     End Sub
 
