@@ -75,14 +75,21 @@ Module Radio
         Return Page("<p>Sorry an error has occurred. Please try again later.</p>")
     End Function
 
-    ''' <summary>A GIF image with the given text drawn on it: captchas and logos.</summary>
+    Private ReadOnly drawing As New Object()
+
+    ''' <summary>
+    ''' A GIF image with the given text drawn on it: captchas and logos. One at a time: Mono's
+    ''' drawing library crashes the whole site when two requests draw at once.
+    ''' </summary>
     Public Function Picture(ByVal text As String, ByVal width As Integer, ByVal height As Integer) As Site.Reply
-        Using image As New System.Drawing.Bitmap(width, height), g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(image), stream As New System.IO.MemoryStream()
-            g.Clear(System.Drawing.Color.White)
-            g.DrawString(text, New System.Drawing.Font(System.Drawing.FontFamily.GenericSansSerif, 12), System.Drawing.Brushes.Black, 4, 4)
-            image.Save(stream, System.Drawing.Imaging.ImageFormat.Gif)
-            Return New Site.Reply(stream.ToArray(), "image/gif")
-        End Using
+        SyncLock drawing
+            Using image As New System.Drawing.Bitmap(width, height), g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(image), stream As New System.IO.MemoryStream()
+                g.Clear(System.Drawing.Color.White)
+                g.DrawString(text, New System.Drawing.Font(System.Drawing.FontFamily.GenericSansSerif, 12), System.Drawing.Brushes.Black, 4, 4)
+                image.Save(stream, System.Drawing.Imaging.ImageFormat.Gif)
+                Return New Site.Reply(stream.ToArray(), "image/gif")
+            End Using
+        End SyncLock
     End Function
 
     ''' <summary>
