@@ -391,7 +391,7 @@ Module Factory
 		Dim myDoc As String = Browser.WebBrowserForm.DocumentText.ToLower
 
 		If scope = "login" Then
-			If myDoc.Length = myDoc.Contains("/mp/captcha/image/") Then
+			If myDoc.Length > 0 = myDoc.Contains("/mp/captcha/image/") Then
 				MessageBox.Show("Error detected, log-in failed without error? Click OK to see details.", "- SiNet Error -", MessageBoxButtons.OK, MessageBoxIcon.Error)
 				Browser.Visible = True
 				Main.ShowBrowserToolStripMenuItem.Checked = True

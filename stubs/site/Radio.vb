@@ -1,11 +1,13 @@
 ' The radio service's web player, for www.sirius.com (us) and www.siriuscanada.ca (ca): the
 ' login page with its captcha, sign-in, the player and its small view listing the stations.
-' Mono's WebBrowser sends no form data, so sign-in is a plain stand-in: whoever asks is in.
+' Mono's WebBrowser sends no form data, so sign-in is a plain stand-in: whoever asks is in, once
+' for each login page served; a second login on the same page gets the login page back.
 
 Module Radio
 
     Private ReadOnly captchas As New Dictionary(Of String, String)
     Private ReadOnly random As New Random()
+    Private loginPageUnused As Boolean
 
     Public Class Station
         Public Category, Genre, Stream, Name As String
@@ -37,6 +39,7 @@ Module Radio
             Next
             SyncLock captchas
                 captchas(id) = code
+                loginPageUnused = True
             End SyncLock
             Return Page("<form method=""post"" action=""" & origin & "/mp/Login/subscriber""><input type=""hidden"" name=""token"" value=""T" & id & """>" & _
                 "<input type=""hidden"" name=""captchaID"" value=""" & id & """><img src=""" & origin & "/mp/captcha/image/" & id & ".jpg"">" & _
@@ -51,6 +54,12 @@ Module Radio
             ' Sent as a GIF: Mono's PictureBox loads a JPEG from the web but does not draw it.
             Return Picture(code, 131, 39)
         ElseIf path.StartsWith("/mp/Login/") Then
+            Dim unused As Boolean
+            SyncLock captchas
+                unused = loginPageUnused
+                loginPageUnused = False
+            End SyncLock
+            If Not unused Then Return Answer(method, New System.Uri(origin & "/mp/"))
             Return Page("<p>Welcome to the player.</p><a href=""" & origin & "/mp/player"">Listen now</a>")
         ElseIf path = "/mp/player" AndAlso query.Contains("activity=minimize") Then
             Dim options As String = "<option value=""none"" input=""none"">Select a stream...</option>"

@@ -20,6 +20,14 @@ Public Class SignInTests
         Assert.That(main.ComboStreamBox.Items, Has.Member("Lithium (034)"), "a station named through getKey's alias")
         Assert.That(main.ComboStreamBox.Items, Has.Member("The Pulse"), "a station the lineup file does not hold")
         Assert.That(main.ComboStreamBox.Items(0), [Is].EqualTo("Hair Nation (039)"))
+
+        ' A login that brings the login page and its captcha back has failed.
+        Dim shown As String = Nothing
+        Dim answer As Timer = Helpers.AnswerDialog(DialogResult.OK, Sub(dialog) shown = dialog.Text)
+        Assert.That(SiNet.Factory.doLogin(), [Is].EqualTo("1"))
+        answer.Stop()
+        Assert.That(shown, [Is].EqualTo("- SiNet Error -"))
+        main.ShowBrowserToolStripMenuItem.PerformClick()
     End Sub
 
     <Test>
