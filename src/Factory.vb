@@ -591,7 +591,7 @@ Module Factory
 
 		'*** Assign the Keywords ***
 
-		Keywords = amazonArtist.ToLower.Replace(" ", "+") & "+" & amazonTitle.ToLower.Replace(" ", "+")
+		Keywords = System.Net.WebUtility.UrlEncode(amazonArtist.ToLower) & "+" & System.Net.WebUtility.UrlEncode(amazonTitle.ToLower)
 
 		'*** Define the request ***
 		webServiceToCall = "http://ecs.amazonaws.com/onca/xml?Service=" & ServiceName _
@@ -673,12 +673,12 @@ Module Factory
 		Dim AssociateTag As String = "YOUR_ASSOCIATE_TAG"
 
 		'*** Define the request ***
-		webServiceToCall = "http://ecs.amazonaws.com/onca/xml?Service=" & ServiceName _
+TRYAGAIN:	webServiceToCall = "http://ecs.amazonaws.com/onca/xml?Service=" & ServiceName _
 		& "&Version=" & ServiceVersion _
 		& "&Operation=" & OperationName _
 		& "&ContentType=text%2Fxml&SubscriptionId=" & SubscriptionId _
 		& "&AssociateTag=" & AssociateTag _
-		& "&SearchIndex=Music" & "&Artist=" & amazonArtist _
+		& "&SearchIndex=Music" & "&Artist=" & System.Net.WebUtility.UrlEncode(amazonArtist) _
 		& "&ResponseGroup=Images,Small,Tracks,ItemAttributes,Offers"
 
 		'*** Send the request and store the result in an XmlDocument ***
@@ -691,7 +691,7 @@ Module Factory
 
 		Dim nodes As XmlNodeList = doc.SelectNodes("//a:Items/*", nsmgr)
 
-TRYAGAIN:	For Each node As XmlNode In nodes
+		For Each node As XmlNode In nodes
 
 			Try
 				'*** No exact artist/title match found.
@@ -777,6 +777,7 @@ TRYAGAIN:	For Each node As XmlNode In nodes
 						End If
 						Main.ToolTipStation.SetToolTip(Main.ListBoxTracks, trackNames)
 
+						ErrorInteger = 0
 						Exit For
 					Else
 						noResults("Sorry, couldn't locate an exact artist match for the title.")
@@ -796,12 +797,12 @@ TRYAGAIN:	For Each node As XmlNode In nodes
 
 		'*** try to shorten the artist/title and try again ***
 		If ErrorInteger = 1 And canTryAgain = True Then
-			If Main.artist.ToLower.Contains(" and ") Then
-				artist = artist.ToLower.Substring(0, Main.artist.IndexOf(" and ") - 2)
+			If amazonArtist.Contains(" and ") Then
+				amazonArtist = amazonArtist.Substring(0, amazonArtist.IndexOf(" and "))
 				canTryAgain = False
 				GoTo TRYAGAIN
-			ElseIf Main.LabelNoArt.Visible = True And Main.title.Contains(" ") = True Then
-				title = title.Substring(0, title.LastIndexOf(" ") - 1)
+			ElseIf Main.LabelNoArt.Visible = True And amazonTitle.Contains(" ") = True Then
+				amazonTitle = amazonTitle.Substring(0, amazonTitle.LastIndexOf(" ") - 1)
 				canTryAgain = False
 				GoTo TRYAGAIN
 			Else

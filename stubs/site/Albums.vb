@@ -1,7 +1,8 @@
 ' The album web service (ecs.amazonaws.com/onca/xml, ItemSearch), answered from data/catalog.txt
 ' in the response shape of its 2008-04-07 version: SearchIndex=Music finds an artist's albums,
 ' SearchIndex=MP3Downloads the songs whose artist and title are all in Keywords. The covers are
-' served under /images/<item number>.gif.
+' served under /images/<item number>.gif. Found items follow the echo of the request and their
+' count, as the service sends them.
 
 Module Albums
 
@@ -13,6 +14,7 @@ Module Albums
         End If
         Dim query As System.Collections.Specialized.NameValueCollection = System.Web.HttpUtility.ParseQueryString(address.Query)
         Dim items As New System.Text.StringBuilder()
+        Dim found As Integer = 0
         For Each f As String() In Site.DataRows("catalog.txt")
             If f(0) = "album" AndAlso query("SearchIndex") = "Music" AndAlso f(1).ToLower() = ("" & query("Artist")).ToLower() Then
                 items.Append("<Item><ASIN>" & f(5) & "</ASIN><DetailPageURL>http://www.amazon.com/dp/" & f(5) & "</DetailPageURL>" & _
@@ -25,13 +27,20 @@ Module Albums
                     number += 1
                 Next
                 items.Append("</Disc></Tracks></Item>")
+                found += 1
             ElseIf f(0) = "mp3" AndAlso query("SearchIndex") = "MP3Downloads" AndAlso (" " & ("" & query("Keywords")).ToLower() & " ").Contains(" " & f(1).ToLower() & " ") AndAlso ("" & query("Keywords")).ToLower().Contains(f(2).ToLower()) Then
                 items.Append("<Item><ASIN>" & f(4) & "</ASIN><DetailPageURL>http://www.amazon.com/dp/" & f(4) & "</DetailPageURL>" & _
                     "<ItemAttributes><Creator Role=""Primary Contributor"">" & Xml(f(1)) & "</Creator><Title>" & Xml(f(2)) & "</Title></ItemAttributes>" & _
                     "<OfferSummary><LowestNewPrice><Amount>" & f(3) & "</Amount></LowestNewPrice></OfferSummary></Item>")
+                found += 1
             End If
         Next
-        If items.Length = 0 Then items.Append("<Request><Errors><Error><Message>We did not find any matches for your request.</Message></Error></Errors></Request>")
+        If items.Length = 0 Then
+            items.Append("<Request><Errors><Error><Message>We did not find any matches for your request.</Message></Error></Errors></Request>")
+        Else
+            items.Insert(0, "<Request><IsValid>True</IsValid><ItemSearchRequest><Artist>" & Xml("" & query("Artist")) & "</Artist><Keywords>" & Xml("" & query("Keywords")) & "</Keywords>" & _
+                "<SearchIndex>" & Xml(query("SearchIndex")) & "</SearchIndex></ItemSearchRequest></Request><TotalResults>" & found & "</TotalResults><TotalPages>1</TotalPages>")
+        End If
         Return New Site.Reply("<?xml version=""1.0"" encoding=""UTF-8""?><ItemSearchResponse xmlns=""" & Space & """><Items>" & items.ToString & "</Items></ItemSearchResponse>", "text/xml")
     End Function
 

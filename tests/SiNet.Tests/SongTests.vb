@@ -52,6 +52,18 @@ Public Class SongTests
     End Sub
 
     <Test>
+    Public Sub AnAlbumNotFoundIsLookedUpAgainUnderTheArtistAloneOrAShorterTitle()
+        ' The band's album holds Refugee; Free Fallin' is on the artist's own album.
+        Helpers.PostSong(34, "Tom Petty And The Heartbreakers", "Refugee", Function() main.LinkLabelBuy.Text = "Damn The Torpedoes")
+        Assert.That(main.LabelNoArt.Visible, [Is].False, "found at once, not looked up again")
+        Helpers.PostSong(34, "Tom Petty And The Heartbreakers", "Free Fallin'", Function() main.LinkLabelBuy.Text = "Full Moon Fever")
+        Assert.That(main.LinkLabelBuy.Text, [Is].EqualTo("Full Moon Fever"))
+        Assert.That(main.LabelNoArt.Visible, [Is].False)
+        Helpers.PostSong(34, "Nirvana", "Smells Like Teen Spirit Live", Function() main.LinkLabelBuy.Text = "Nevermind")
+        Assert.That(main.LinkLabelBuy.Text, [Is].EqualTo("Nevermind"))
+    End Sub
+
+    <Test>
     Public Sub AnArtistSirenRingsOnAnyChannelAndTunesIt()
         Helpers.PostSong(34, "Def Leppard", "Rocket", Function() main.title = "Rocket")
         Helpers.AnswerDialog(DialogResult.Yes)
