@@ -1089,9 +1089,9 @@ ROLLEM:			While Not Main.Height = Main.maxHeight
 				station = station.Substring(0, station.IndexOf("(") - 1)
 			End If
 		Else
-			If station.Contains("-") Then
-				' In number-first mode a fixed six-character prefix is dropped before the lookup.
-				station = station.Remove(0, 6)
+			If station.Contains(" - ") Then
+				' In number-first mode the "<number> - " prefix is dropped before the lookup.
+				station = station.Remove(0, station.IndexOf(" - ") + 3)
 			End If
 		End If
 		Return station

@@ -48,7 +48,9 @@ Public Class SignInTests
         Assert.That(SiNet.Factory.getURL(main.thePlayerURL, "getstreams"), [Is].EqualTo("0"))
         Assert.That(main.ComboStreamBox.Items(0), [Is].EqualTo("014 - The Coffee House"))
         Assert.That(main.ComboStreamBox.Items, Has.Member("100 - Howard 100"))
-        Assert.That(main.ComboStreamBox.Items.Count, [Is].EqualTo(8), "fetching again does not add the stations twice")
+        Assert.That(main.ComboStreamBox.Items.Count, [Is].EqualTo(9), "fetching again does not add the stations twice")
+        main.ComboStreamBox.SelectedItem = "Hits-1"
+        Assert.That(main.AxWindowsMediaPlayer1.URL, [Does].EndWith("hits1.asx"), "a name with a hyphen and no number")
     End Sub
 
     <Test>
