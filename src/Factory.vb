@@ -189,8 +189,8 @@ Module Factory
 			' In guest mode the password is sent under "encryptedPassword" instead of "password".
 			' The captcha answer and the token and captcha ID read by getCapToken must come from
 			' the same page load.
-			Dim postData As Byte() = System.Text.Encoding.ASCII.GetBytes("activity=login&type=" & theLoginPath & "&token=" & theToken & "&username=" & My.Settings.sinetUser & _
-			"&" & thePasswordType & "=" & My.Settings.sinetPass & "&captchaID=" & theCaptchaID & "&captcha_response=" & Main.captchaCode & "&loginForm=" & theLoginPath)
+			Dim postData As Byte() = System.Text.Encoding.ASCII.GetBytes("activity=login&type=" & theLoginPath & "&token=" & theToken & "&username=" & System.Net.WebUtility.UrlEncode(My.Settings.sinetUser) & _
+			"&" & thePasswordType & "=" & System.Net.WebUtility.UrlEncode(My.Settings.sinetPass) & "&captchaID=" & theCaptchaID & "&captcha_response=" & Main.captchaCode & "&loginForm=" & theLoginPath)
 			Dim cHeader As String = "Content-Type: application/x-www-form-urlencoded" & vbNewLine & "Referer: " & Main.theCountryURL & vbNewLine
 			If Not postData.Length > 0 Then
 				Return (1)
