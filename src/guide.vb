@@ -33,9 +33,9 @@ Public Class Guide
         Dim url As String = Nothing
 
         If e.ColumnIndex = DataGridView1.Columns("more_info").Index Then
-            url = DataGridView1.Rows(e.RowIndex).Cells("youwillhear").Value.ToString
+            url = Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells("youwillhear").Value)
 
-            If url Is Nothing Then                'no url
+            If url = "" Then                'no url
                 Exit Sub
             End If
 
@@ -98,7 +98,7 @@ Public Class Guide
             e.Value = Drawing.Image.FromStream(New System.IO.MemoryStream(New System.Net.WebClient().DownloadData(data)))        ' get the pic formatted.
         End If
         ' For the us setting, the Listen Now link is blanked on rows whose sirca value is "Yes".
-        If (DataGridView1.Columns(e.ColumnIndex).Name.Equals("listen") And (DataGridView1.Rows(e.RowIndex).Cells("sirca").Value.ToString = "Yes") And (My.Settings.sinetCountry = "us")) Then          ' we must remove listen now button from sirca channels if the site is US ones for now till we figure out how to make censorship work with jabber awake/back/away etc.
+        If (DataGridView1.Columns(e.ColumnIndex).Name.Equals("listen") AndAlso (Convert.ToString(DataGridView1.Rows(e.RowIndex).Cells("sirca").Value) = "Yes") And (My.Settings.sinetCountry = "us")) Then          ' we must remove listen now button from sirca channels if the site is US ones for now till we figure out how to make censorship work with jabber awake/back/away etc.
             e.Value = Nothing            ' if the row is a StationName of a Sirca, then make the listen link "blank".
 
         End If

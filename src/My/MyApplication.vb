@@ -5,7 +5,7 @@ Namespace My
         ''' Raised whenever network availability changes, whether lost or regained.
         ''' </summary>
         Private Sub MyApplication_NetworkAvailabilityChanged(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.Devices.NetworkAvailableEventArgs) Handles Me.NetworkAvailabilityChanged
-            MessageBox.Show("Did your internet connection just go away?", "- SiNet Special Event -", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
+            If Not e.IsNetworkAvailable Then MessageBox.Show("Did your internet connection just go away?", "- SiNet Special Event -", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
         End Sub
 
         ''' <summary>
