@@ -39,13 +39,13 @@ Module Factory
 		Return st.ToString
 	End Function
 
-	Private Function FindHTMLImg(ByVal sreachSrcString As String) As String
+	Private Function FindHTMLImg(ByVal searchSrcString As String) As String
 
 		Try
 			For Each hTag As HtmlElement In Browser.WebBrowserForm.Document.GetElementsByTagName("img")
 				' Returns the first img whose src contains the given fragment. It returns Nothing
 				' when none matches or the document cannot be read.
-				If hTag.GetAttribute("src").ToString.Contains(sreachSrcString) Then
+				If hTag.GetAttribute("src").ToString.Contains(searchSrcString) Then
 					Return hTag.GetAttribute("src").ToString.Trim
 				End If
 			Next
@@ -496,12 +496,12 @@ Module Factory
 			Return (System.String.Empty)
 		End If
 
-		Dim LoadXml = New XmlDocument
+		Dim doc = New XmlDocument
 
-		LoadXml.Load(stationInfoXML)
+		doc.Load(stationInfoXML)
 		' Only channels flagged sirflag="Yes" are returned. getKey is applied again here, and that
 		' is harmless: every key it produces maps to itself.
-		Dim nodes As XmlNodeList = LoadXml.SelectNodes("/lineup/category/genre/channel[@key=""" & getKey(station) & """ and @sirflag=""Yes""]/*")
+		Dim nodes As XmlNodeList = doc.SelectNodes("/lineup/category/genre/channel[@key=""" & getKey(station) & """ and @sirflag=""Yes""]/*")
 		' Fields are appended in the XML child order, and station_name resets the accumulator.
 		' Callers index the split result as 0=name, 1=number, 2=description, 3=url, 4=logo, which
 		' holds only when the children appear in that order.
@@ -750,15 +750,15 @@ TRYAGAIN:	webServiceToCall = "http://ecs.amazonaws.com/onca/xml?Service=" & Serv
 							If output.Name.Equals("Tracks") Then
 								For Each discTitle As XmlNode In output.Item("Disc").ChildNodes
 									trackNames &= listBoxCount & ") " & discTitle.InnerText & vbNewLine
-									Dim trackName0 As String = ""
+									Dim trackName As String = ""
 									' List entries are cut to 23 characters plus "...", while the
 									' tooltip keeps the full titles up to 63 characters in total.
 									If discTitle.InnerText.Length > 23 Then
-										trackName0 = discTitle.InnerText.Substring(0, 23) & "..."
+										trackName = discTitle.InnerText.Substring(0, 23) & "..."
 									Else
-										trackName0 = discTitle.InnerText
+										trackName = discTitle.InnerText
 									End If
-									Main.ListBoxTracks.Items.Add(listBoxCount & ") " & trackName0)
+									Main.ListBoxTracks.Items.Add(listBoxCount & ") " & trackName)
 									' If several titles start with the song title, the last one
 									' stays selected.
 									If fixQuirks(discTitle.InnerText).StartsWith(fixQuirks(amazonTitle)) Then
@@ -893,11 +893,11 @@ TRYAGAIN:	webServiceToCall = "http://ecs.amazonaws.com/onca/xml?Service=" & Serv
 		End If
 	End Sub
 
-	Public Sub noResults(ByVal showTest As String)
+	Public Sub noResults(ByVal showText As String)
 		'*** If there is no results found ***
 		doSeeAlbumInfo(False)
 		If My.Settings.sinetMoreInfo Then
-			Main.LabelNoArt.Text = showTest
+			Main.LabelNoArt.Text = showText
 			Main.LabelNoArt.Location = New Point(Main.LabelNoArt.Location.X, Main.TableLayoutPanel1.Location.Y + 75)
 			Main.LabelNoArt.BringToFront()
 			Main.LabelNoArt.Visible = True
@@ -1135,10 +1135,10 @@ ROLLEM:			While Not Main.Height = Main.maxHeight
 			Return (System.String.Empty)
 		End If
 
-		Dim LoadXml = New XmlDocument
+		Dim doc = New XmlDocument
 
-		LoadXml.Load(stationInfoXML)
-		Dim nodes As XmlNodeList = LoadXml.SelectNodes("/lineup/category/genre/channel/*")
+		doc.Load(stationInfoXML)
+		Dim nodes As XmlNodeList = doc.SelectNodes("/lineup/category/genre/channel/*")
 		For Each chan_node As XmlNode In nodes
 			' Val reads only the leading number, so "34abc" matches channel 34. The channel's
 			' first child is returned as its name.
@@ -1154,7 +1154,7 @@ ROLLEM:			While Not Main.Height = Main.maxHeight
 		Return Not Type.GetType("Mono.Runtime") Is Nothing
 	End Function
 
-	Function ReturnNonAlpha(ByVal sString As String) As String
+	Function ReturnDigits(ByVal sString As String) As String
 
 		Dim iCount As Integer
 		Dim retVal As String = Nothing

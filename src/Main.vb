@@ -390,7 +390,7 @@ Public Class Main
         Dim song() As String = msg.Body.Split("|"c)
         If song.Length < 3 Then Exit Sub
         checkSirens(Val(song(0)), song(1), song(2))
-        If currentStation Is Nothing OrElse Val(ReturnNonAlpha(currentStation.Replace(getStationName(currentStation), ""))) <> Val(song(0)) Then Exit Sub
+        If currentStation Is Nothing OrElse Val(ReturnDigits(currentStation.Replace(getStationName(currentStation), ""))) <> Val(song(0)) Then Exit Sub
         artist = song(1)
         title = song(2)
         If My.Settings.sinetShowSongName Then

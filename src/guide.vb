@@ -53,15 +53,15 @@ Public Class Guide
 
             Dim real_name As String = DataGridView1.Rows(e.RowIndex).Cells("station_name").Value.ToString
             Dim loc As Integer = -1                 'location in combo box
-            Dim items As String = Nothing           'the items currently in combo box
+            Dim item As String = Nothing            'an item currently in combo box
             Dim c As Integer = 0
 
             'now we have to see if the channel is in the stream selection combobox in the main form, then select it if it is
             If Main.ComboStreamBox.Items.Count > 1 Then
                 ' A count above one is what the message below treats as logged in.
-                For Each items In Main.ComboStreamBox.Items
+                For Each item In Main.ComboStreamBox.Items
                     ' Matching is by substring, and a later match overwrites an earlier one.
-                    If items.Contains(real_name) Then
+                    If item.Contains(real_name) Then
                         loc = c
                     End If
                     c += 1

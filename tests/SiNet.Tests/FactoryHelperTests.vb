@@ -1,5 +1,5 @@
 ''' <summary>
-''' The public helpers that must stay right (job 16): the hash, digits, the lineup lookups.
+''' The public helpers that must stay right: the hash, digits, the lineup lookups.
 ''' </summary>
 <TestFixture>
 Public Class FactoryHelperTests
@@ -11,9 +11,9 @@ Public Class FactoryHelperTests
     End Sub
 
     <Test>
-    Public Sub ReturnNonAlphaKeepsDigitsOrGivesNothing()
-        Assert.That(SiNet.Factory.ReturnNonAlpha("Ch 34!"), [Is].EqualTo("34"))
-        Assert.That(SiNet.Factory.ReturnNonAlpha("Lithium"), [Is].Null)
+    Public Sub ReturnDigitsKeepsDigitsOrGivesNothing()
+        Assert.That(SiNet.Factory.ReturnDigits("Ch 34!"), [Is].EqualTo("34"))
+        Assert.That(SiNet.Factory.ReturnDigits("Lithium"), [Is].Null)
     End Sub
 
     <Test>

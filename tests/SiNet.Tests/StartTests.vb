@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 1, the start: the splash steps, then the main window.
+''' The start: the splash steps, then the main window.
 ''' </summary>
 <TestFixture>
 Public Class StartTests
