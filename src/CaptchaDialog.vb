@@ -50,7 +50,7 @@ Public Class CaptchaDialog
     Private Sub PictureBoxCapListen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBoxCapListen.Click
         ' The audio URL comes from the image URL by replacing every "jpg" with "wav" and "image"
         ' with "voice", e.g. .../image/x.jpg becomes .../voice/x.wav.
-        Main.AxWindowsMediaPlayer1.URL = (CaptchaBox.ImageLocation).Replace("jpg", "wav").Replace("image", "voice")
+        Main.AxWindowsMediaPlayer1.URL = CaptchaBox.ImageLocation.Replace("jpg", "wav").Replace("image", "voice")
         Main.AxWindowsMediaPlayer1.Ctlcontrols.play()
         ' The audio code allows up to 5 characters, and once enableVoice is set, any length over 3
         ' enables Verify.

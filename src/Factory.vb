@@ -45,8 +45,8 @@ Module Factory
 			For Each hTag As HtmlElement In Browser.WebBrowserForm.Document.GetElementsByTagName("img")
 				' Returns the first img whose src contains the given fragment. It returns Nothing
 				' when none matches or the document cannot be read.
-				If hTag.GetAttribute("src").ToString.Contains(searchSrcString) Then
-					Return hTag.GetAttribute("src").ToString.Trim
+				If hTag.GetAttribute("src").Contains(searchSrcString) Then
+					Return hTag.GetAttribute("src").Trim
 				End If
 			Next
 			Return Nothing
@@ -62,8 +62,8 @@ Module Factory
 			For Each hTag As HtmlElement In Browser.WebBrowserForm.Document.GetElementsByTagName("input")
 				' The input name is matched with Contains, so the first input in document order
 				' whose name includes formInputName wins.
-				If hTag.GetAttribute("name").ToString.Contains(formInputName) Then
-					Return hTag.GetAttribute("value").ToString.Trim
+				If hTag.GetAttribute("name").Contains(formInputName) Then
+					Return hTag.GetAttribute("value").Trim
 				End If
 			Next
 			Return Nothing
@@ -80,12 +80,12 @@ Module Factory
 
 		Try
 			For Each hTag As HtmlElement In Browser.WebBrowserForm.Document.GetElementsByTagName("option")
-				If Not hTag.GetAttribute("input").ToString.Equals("none") Then
+				If Not hTag.GetAttribute("input").Equals("none") Then
 
-					Dim myChanName As String = hTag.InnerText.ToString.Trim
+					Dim myChanName As String = hTag.InnerText.Trim
 					' The option value must hold category|genre|stream. Options with fewer than
 					' three parts are skipped.
-					Dim aChannelString As Array = Split(hTag.GetAttribute("value").ToString, "|")
+					Dim aChannelString As Array = Split(hTag.GetAttribute("value"), "|")
 
 					If aChannelString.Length > 2 Then
 
@@ -285,8 +285,8 @@ Module Factory
 		Try
 			' The first EMBED whose SRC is an absolute http URL is taken as the stream playlist.
 			For Each hTag As HtmlElement In Browser.WebBrowserForm.Document.GetElementsByTagName("EMBED")
-				If hTag.GetAttribute("SRC").ToString.StartsWith("http://") Then
-					theStreamASX = hTag.GetAttribute("SRC").ToString.Trim
+				If hTag.GetAttribute("SRC").StartsWith("http://") Then
+					theStreamASX = hTag.GetAttribute("SRC").Trim
 					Exit For
 				End If
 			Next
@@ -641,7 +641,7 @@ Module Factory
 			End If
 
 		Catch ex As Exception
-			writeLog(4, "getMP3URL error: " & ex.Message & " | " & ex.StackTrace.ToString, True)
+			writeLog(4, "getMP3URL error: " & ex.Message & " | " & ex.StackTrace, True)
 			Main.LinkLabelBuyMP3.Text = "Locate This Song.."
 			Main.buyMP3 = "http://www.google.com/cse?cx=partner-pub-0000000000000000%3AYOUR_CSE_ID&q=" & Keywords & "&sa=Search"
 		End Try
@@ -735,10 +735,7 @@ TRYAGAIN:	webServiceToCall = "http://ecs.amazonaws.com/onca/xml?Service=" & Serv
 
 						getAmazonMP3Download(amazonArtist, amazonTitle)
 						Dim myDate As String = node.Item("ItemAttributes").Item("ReleaseDate").InnerText
-						Dim dateValue As New DateTime(1990, 5, 6)
-						Dim dateConverter = System.ComponentModel.TypeDescriptor.GetConverter(dateValue)
-						' The converter is picked from a DateTime value's type, so dateValue only
-						' supplies the type and never the result.
+						Dim dateConverter = System.ComponentModel.TypeDescriptor.GetConverter(GetType(DateTime))
 						Dim dt As DateTime = dateConverter.ConvertFrom(myDate)
 						Main.LabelReleaseDate.Text = "Released: " & MonthName(dt.Month) & " " & dt.Day & ", " & dt.Year
 
@@ -790,7 +787,7 @@ TRYAGAIN:	webServiceToCall = "http://ecs.amazonaws.com/onca/xml?Service=" & Serv
 				End If
 			Catch ex As Exception
 				noResults("Sorry, I was busy catching an error.")
-				writeLog(5, "AMAZON INFO ERROR: " & ex.Message & " | " & ex.StackTrace.ToString, True)
+				writeLog(5, "AMAZON INFO ERROR: " & ex.Message & " | " & ex.StackTrace, True)
 				ErrorInteger = 1
 			End Try
 		Next
@@ -1143,7 +1140,7 @@ ROLLEM:			While Not Main.Height = Main.maxHeight
 			' Val reads only the leading number, so "34abc" matches channel 34. The channel's
 			' first child is returned as its name.
 			If chan_node.Name.Equals("channelsortnumber") And Val(chan_node.InnerText) = channel And chan_node.ParentNode.Attributes.GetNamedItem("sirflag").InnerText = "Yes" Then
-				Return chan_node.ParentNode.FirstChild.InnerText.ToString
+				Return chan_node.ParentNode.FirstChild.InnerText
 			End If
 		Next
 		Return (System.String.Empty)

@@ -9,23 +9,19 @@ Public NotInheritable Class SplashScreen
 #Region "Public Functions"
 
     Public Sub UpdateLabelTextInternetConnection()
-        Dim labelText As String = "Checking internet connection..."
-        Me.LabelLoadStatus.Text = labelText
+        Me.LabelLoadStatus.Text = "Checking internet connection..."
     End Sub
 
     Public Sub UpdateLabelTextUpdates()
-        Dim labelText As String = "Checking for updates..."
-        Me.LabelLoadStatus.Text = labelText
+        Me.LabelLoadStatus.Text = "Checking for updates..."
     End Sub
 
     Public Sub UpdateLabelTextUserSettings()
-        Dim labelText As String = "Loading user settings..."
-        Me.LabelLoadStatus.Text = labelText
+        Me.LabelLoadStatus.Text = "Loading user settings..."
     End Sub
 
     Public Sub UpdateLabelTextSinetSiren()
-        Dim labelText As String = "Starting SiNet Siren..."
-        Me.LabelLoadStatus.Text = labelText
+        Me.LabelLoadStatus.Text = "Starting SiNet Siren..."
     End Sub
 
 #End Region

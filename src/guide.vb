@@ -6,22 +6,17 @@ Public Class Guide
     Private Sub Guide_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim oXmlData As New Xml.XmlDataDocument()
-            Dim dsTemp As DataSet
 
             ' The relative path resolves against the working directory, and the grid's DataMember
             ' expects the file to hold a "channel" table.
             oXmlData.DataSet.ReadXml("station_info.xml")
 
-            dsTemp = New DataSet("NewStationDataSet")
-            dsTemp = oXmlData.DataSet
-
-            DataGridView1.DataSource = dsTemp
+            DataGridView1.DataSource = oXmlData.DataSet
             ' Mono binds the grid to the "channel" table only when DataMember is set after DataSource.
             DataGridView1.DataMember = "channel"
 
-            ' Column 3 is more_info, which is bound to service_id, so the guide opens sorted by
-            ' service_id.
-            DataGridView1.Sort(DataGridView1.Columns(3), ListSortDirection.Ascending)
+            ' more_info is bound to service_id, so the guide opens sorted by service_id.
+            DataGridView1.Sort(more_info, ListSortDirection.Ascending)
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Error!", MessageBoxButtons.OK)
