@@ -962,6 +962,9 @@ TRYAGAIN:	webServiceToCall = "http://ecs.amazonaws.com/onca/xml?Service=" & Serv
 			Else
 				Main.ButtonMute.Text = "Mute"
 			End If
+			' The tray's Controls items carry the buttons' captions.
+			Main.StopControlsContextMenuItem.Text = Main.ButtonStop.Text
+			Main.MuteControlsContextMenuItem.Text = Main.ButtonMute.Text
 		End If
 
 	End Sub

@@ -271,7 +271,6 @@ Public Class Main
             PictureBoxPrvStation.Visible = True
         End If
         currentStation = ComboStreamBox.SelectedItem
-        StopControlsContextMenuItem.Text = ButtonStop.Text
     End Sub
 
     ''' <summary>
@@ -307,14 +306,12 @@ Public Class Main
             mplayerCommand("loadlist """ & AxWindowsMediaPlayer1.URL & """")
         End If
         iconifyPlayer()
-        StopControlsContextMenuItem.Text = ButtonStop.Text
     End Sub
 
     Private Sub ButtonMute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMute.Click, MuteControlsContextMenuItem.Click
         AxWindowsMediaPlayer1.settings.mute = Not AxWindowsMediaPlayer1.settings.mute
         mplayerCommand("mute " & If(AxWindowsMediaPlayer1.settings.mute, 1, 0))
         iconifyPlayer()
-        MuteControlsContextMenuItem.Text = ButtonMute.Text
     End Sub
 
     Private Sub TrackBarVolume_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBarVolume.Scroll
